@@ -1,0 +1,65 @@
+Partial Class TemplateMassCalc1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents InstructionsForUseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AuthorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Version10ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents UseOfThisProgramMayBeCitedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents chkBox_Sulfer As System.Windows.Forms.CheckBox
+    Friend WithEvents txb_S_number As System.Windows.Forms.TextBox
+    Friend WithEvents GlycanToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents rdb_PELSALIO_element As System.Windows.Forms.RadioButton
+    Friend WithEvents rdb_biological_element As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents NotifyIcon1 As System.Windows.Forms.NotifyIcon
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents btnFormula As System.Windows.Forms.Button
+    Friend WithEvents txbAlert As System.Windows.Forms.TextBox
+    Friend WithEvents SeMethionineToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VValineToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeMethionineToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeMethionineToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuResidueFormula As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CHONToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents R6121400ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents N462200ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents D453100ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents C351110ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents E573100ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Q582200ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents G231100ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents H671300ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents I6111100ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents L6111100ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents K6121200ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents M591110ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents F991100ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents P571100ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents S352100ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T472100ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents W11101200ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Y992100ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents V591100ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents U351101ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents X351101ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripTextBox2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents O1219320000ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents J361500001ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents chkbxCtermAmidation As System.Windows.Forms.CheckBox
+    Friend WithEvents btnStdU As System.Windows.Forms.Button
+    Friend WithEvents txbUout As System.Windows.Forms.TextBox
+    Friend WithEvents running_label As System.Windows.Forms.Label
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents chbMoxidized As System.Windows.Forms.CheckBox
+    Friend WithEvents chb_Deamidation As System.Windows.Forms.CheckBox
+
+End Class

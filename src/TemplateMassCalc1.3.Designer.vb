@@ -1,0 +1,63 @@
+Partial Class TemplateMassCalc1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents chb_G0F As System.Windows.Forms.CheckBox
+    Friend WithEvents chb_G1F_number As System.Windows.Forms.CheckBox
+    Friend WithEvents chb_O_glycan As System.Windows.Forms.CheckBox
+    Friend WithEvents txb_M_ox_number As System.Windows.Forms.TextBox
+    Friend WithEvents txb_deamid_N_number As System.Windows.Forms.TextBox
+    Friend WithEvents txb_G0F_number As System.Windows.Forms.TextBox
+    Friend WithEvents txb_G1F_number As System.Windows.Forms.TextBox
+    Friend WithEvents txb_O_link_number As System.Windows.Forms.TextBox
+    Friend WithEvents lblmz6 As System.Windows.Forms.Label
+    Friend WithEvents lblmz5 As System.Windows.Forms.Label
+    Friend WithEvents lblmz4 As System.Windows.Forms.Label
+    Friend WithEvents txbmz6 As System.Windows.Forms.TextBox
+    Friend WithEvents txbmz5 As System.Windows.Forms.TextBox
+    Friend WithEvents txbmz4 As System.Windows.Forms.TextBox
+    Friend WithEvents SingleOxidizedMethionineToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DoubleoxidizedMethionineToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TripleoxidizedMethionineToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SingleoxidizedTryptophanToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeamidatedAsparagineToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EamidatedGlutamineToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents txb_deamid_Q_number As System.Windows.Forms.TextBox
+    Friend WithEvents chb_Q_Deamidation As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents txb_Mannose_A As System.Windows.Forms.TextBox
+    Friend WithEvents txb_Galactose_A As System.Windows.Forms.TextBox
+    Friend WithEvents txb_Fucose_A As System.Windows.Forms.TextBox
+    Friend WithEvents txb_Sialic_A As System.Windows.Forms.TextBox
+    Friend WithEvents txb_Nacetyl_A As System.Windows.Forms.TextBox
+    Friend WithEvents chkBox_Glycan_B As System.Windows.Forms.CheckBox
+    Friend WithEvents txb_Mannose_B As System.Windows.Forms.TextBox
+    Friend WithEvents txb_Galactose_B As System.Windows.Forms.TextBox
+    Friend WithEvents txb_Fucose_B As System.Windows.Forms.TextBox
+    Friend WithEvents txb_Sialic_B As System.Windows.Forms.TextBox
+    Friend WithEvents txb_Nacetyl_B As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents grBox_NST_A As System.Windows.Forms.GroupBox
+    Friend WithEvents rdb_T_A As System.Windows.Forms.RadioButton
+    Friend WithEvents rdb_S_A As System.Windows.Forms.RadioButton
+    Friend WithEvents rdb_N_A As System.Windows.Forms.RadioButton
+    Friend WithEvents grBox_NST_B As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton4 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton5 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton6 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdb_T_B As System.Windows.Forms.RadioButton
+    Friend WithEvents rdb_S_B As System.Windows.Forms.RadioButton
+    Friend WithEvents rdb_N_B As System.Windows.Forms.RadioButton
+    Friend WithEvents txb_GalN_A As System.Windows.Forms.TextBox
+
+End Class

@@ -1,0 +1,697 @@
+Option Explicit On
+
+Partial Public Class TemplateMassCalc1
+    Inherits System.Windows.Forms.Form
+
+    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFormula.Click
+        Dim Hcount As Integer = 0
+        Dim HNAc_Residues() As String
+        Dim sequenceFormulaP1() As Integer
+        Dim HNAcArray() As String
+        Dim MassArray1() As Double
+        Dim SeqArray() As String
+        Dim Fucose_Counter As Integer = 0
+        Dim temp_mass As Double = 0
+        'Define Counters for Residues 
+        Dim ResidueCount As Integer = 0
+
+        ' Clear the output text box
+        ClearOutputText()
+
+        ToolStripStatusLabel2.Text = Now
+
+        Call InitialFormulaConditionsFormula()
+
+
+        Dim SanitizedSequence As SeqCarrier
+        Dim i As Integer
+        Dim Hcount2 As Integer
+
+        'average mass alert
+        If (RdbAverageMass.Checked) Then
+            ' The message box is modal and appears before validation, even when the sequence turns
+            ' out to be invalid.
+            System.Windows.Forms.MessageBox.Show("Average values will be displayed, press enter to continue", "Average Value Alert")
+        End If
+
+        'error check current entered sequence
+        SanitizedSequence = SanitizeSequence(Me.txbSequence.Text, False, True)
+        ' By the time an invalid sequence exits here, the modifier controls are already disabled
+        ' and txbIons already cleared.
+        If Not InputFieldErrorCheck(SanitizedSequence) Then
+            Exit Sub
+        End If
+
+        ' Sized one past the trimmed length. Each slot n holds the single character at position
+        ' n+1, taken by cutting the left n+1 characters and keeping the last one.
+        ReDim HNAc_Residues(Len(Trim(SanitizedSequence.txtSStext))) 'make array to hold Residues.
+        'Take out all HNAc residues
+        For Hcount = 0 To Len(Trim(SanitizedSequence.txtSStext)) - 1
+            HNAc_Residues(Hcount) = Strings.Right(Strings.Left(Trim(SanitizedSequence.txtSStext), Hcount + 1), 1)
+            ' "&" splits the sequence into segments, so the number of segments is always this
+            ' count plus one.
+            If HNAc_Residues(Hcount) = "&" Then 'Looks for the amino acid stand in for HNAc
+                Fucose_Counter = Fucose_Counter + 1
+            End If
+        Next Hcount
+
+        ' Segments run from index 0 to Fucose_Counter. The extra slot at Fucose_Counter+1 is never
+        ' written by the split loop.
+        ReDim sequenceFormulaP1(Fucose_Counter + 1)
+        ReDim MassArray1(Fucose_Counter + 1) ' Redim the array for individual residue masses
+        ReDim SeqArray(Fucose_Counter + 1) 'array that will contain a match if the residue is recognized
+        ReDim HNAcArray(Fucose_Counter + 1)
+        ' Characters are appended to the current segment and each "&" moves on to the next one;
+        ' the "&" itself is dropped. For example, "AB&CD" gives SeqArray(0)="AB" and
+        ' SeqArray(1)="CD". A leading, trailing or doubled "&" leaves a segment that was never
+        ' assigned (Nothing), and the loop below still passes it to GetMass.
+        For Hcount2 = 0 To Len(Trim(SanitizedSequence.txtSStext)) - 1
+            If HNAc_Residues(Hcount2) <> "&" Then
+                SeqArray(ResidueCount) = SeqArray(ResidueCount) & HNAc_Residues(Hcount2)
+            Else
+                sequenceFormulaP1(ResidueCount) = ResidueCount
+                ResidueCount = ResidueCount + 1
+            End If
+        Next Hcount2
+
+
+        'Amino acid Formula Counter.
+        For i = 0 To Fucose_Counter
+            'resolve actual formula for every residue in sequence 
+            Dim NumbOfMol As MassFormula
+            ' Every segment is resolved on its own, so each one gets its own output line.
+            NumbOfMol = GetMass(SeqArray(i))
+
+
+            'Adds the Se-78 and Se-80 counts into the selenium total
+            NumbOfMol.intSelenium = NumbOfMol.intSelenium + (NumbOfMol.intSelenium78 + NumbOfMol.intSelenium80)
+
+
+            'append the formula line for the elements present
+            If NumbOfMol.intSulfur > 0 And NumbOfMol.intSelenium > 0 And NumbOfMol.intPhosphorus > 0 Then
+                With Me.txbIons
+                    .Text = Me.txbIons.Text + "C" + CStr(NumbOfMol.intCarbon) + "H" + CStr(NumbOfMol.intHydrogen) + "N" + CStr(NumbOfMol.intNitrogen) + "O" + CStr(NumbOfMol.intOxygen) + "P" + CStr(NumbOfMol.intPhosphorus) + "S" + CStr(NumbOfMol.intSulfur) + "Se" + CStr(NumbOfMol.intSelenium) + ControlChars.Tab + FormatNumber(NumbOfMol.Mass, 5) + ControlChars.Tab + SeqArray(i) + ControlChars.NewLine
+                End With
+            ElseIf NumbOfMol.intSulfur > 0 And NumbOfMol.intSelenium > 0 Then
+                With Me.txbIons
+                    .Text = Me.txbIons.Text + "C" + CStr(NumbOfMol.intCarbon) + "H" + CStr(NumbOfMol.intHydrogen) + "N" + CStr(NumbOfMol.intNitrogen) + "O" + CStr(NumbOfMol.intOxygen) + "S" + CStr(NumbOfMol.intSulfur) + "Se" + CStr(NumbOfMol.intSelenium) + ControlChars.Tab + FormatNumber(NumbOfMol.Mass, 5) + ControlChars.Tab + SeqArray(i) + ControlChars.NewLine
+                End With
+            ElseIf NumbOfMol.intSulfur > 0 And NumbOfMol.intPhosphorus > 0 Then
+                With Me.txbIons
+                    .Text = Me.txbIons.Text + "C" + CStr(NumbOfMol.intCarbon) + "H" + CStr(NumbOfMol.intHydrogen) + "N" + CStr(NumbOfMol.intNitrogen) + "O" + CStr(NumbOfMol.intOxygen) + "P" + CStr(NumbOfMol.intPhosphorus) + "S" + CStr(NumbOfMol.intSulfur) + ControlChars.Tab + FormatNumber(NumbOfMol.Mass, 5) + ControlChars.Tab + SeqArray(i) + ControlChars.NewLine
+                End With
+            ElseIf NumbOfMol.intSulfur > 0 Then
+                With Me.txbIons
+                    .Text = Me.txbIons.Text + "C" + CStr(NumbOfMol.intCarbon) + "H" + CStr(NumbOfMol.intHydrogen) + "N" + CStr(NumbOfMol.intNitrogen) + "O" + CStr(NumbOfMol.intOxygen) + "S" + CStr(NumbOfMol.intSulfur) + "      " + ControlChars.Tab + FormatNumber(NumbOfMol.Mass, 5) + ControlChars.Tab + SeqArray(i) + ControlChars.NewLine
+                End With
+            ElseIf NumbOfMol.intSelenium > 0 And NumbOfMol.intPhosphorus > 0 Then
+                With Me.txbIons
+                    .Text = Me.txbIons.Text + "C" + CStr(NumbOfMol.intCarbon) + "H" + CStr(NumbOfMol.intHydrogen) + "N" + CStr(NumbOfMol.intNitrogen) + "O" + CStr(NumbOfMol.intOxygen) + "P" + CStr(NumbOfMol.intPhosphorus) + "Se" + CStr(NumbOfMol.intSelenium) + ControlChars.Tab + FormatNumber(NumbOfMol.Mass, 5) + ControlChars.Tab + SeqArray(i) + ControlChars.NewLine
+                End With
+            ElseIf NumbOfMol.intSelenium > 0 Then
+                With Me.txbIons
+                    .Text = Me.txbIons.Text + "C" + CStr(NumbOfMol.intCarbon) + "H" + CStr(NumbOfMol.intHydrogen) + "N" + CStr(NumbOfMol.intNitrogen) + "O" + CStr(NumbOfMol.intOxygen) + "Se" + CStr(NumbOfMol.intSelenium) + "      " + ControlChars.Tab + FormatNumber(NumbOfMol.Mass, 5) + ControlChars.Tab + SeqArray(i) + ControlChars.NewLine
+                End With
+            ElseIf NumbOfMol.intPhosphorus > 0 Then
+                With Me.txbIons
+                    .Text = Me.txbIons.Text + "C" + CStr(NumbOfMol.intCarbon) + "H" + CStr(NumbOfMol.intHydrogen) + "N" + CStr(NumbOfMol.intNitrogen) + "O" + CStr(NumbOfMol.intOxygen) + "P" + CStr(NumbOfMol.intPhosphorus) + "     " + ControlChars.Tab + FormatNumber(NumbOfMol.Mass, 5) + ControlChars.Tab + SeqArray(i) + "     " + ControlChars.NewLine
+                End With
+            Else
+                With Me.txbIons
+                    .Text = Me.txbIons.Text + "C" + CStr(NumbOfMol.intCarbon) + "H" + CStr(NumbOfMol.intHydrogen) + "N" + CStr(NumbOfMol.intNitrogen) + "O" + CStr(NumbOfMol.intOxygen) + "       " + ControlChars.Tab + FormatNumber(NumbOfMol.Mass, 5) + ControlChars.Tab + SeqArray(i) + ControlChars.NewLine
+                End With
+            End If
+
+        Next
+    End Sub
+    ''' <summary>
+    ''' Puts the form in formula-listing mode: modifier options are disabled and unchecked, the
+    ''' alert is shown and the ion text is emptied.
+    ''' </summary>
+    Private Sub InitialFormulaConditionsFormula()
+        Me.txbIons.Enabled = True
+        Me.chkPyroGlutamate.Enabled = False
+        Me.txbUserResidue.Enabled = False
+        Me.txb_S_number.Enabled = False
+        Me.txbAddMass.Enabled = False
+        Me.chbUserDefinedMass.Enabled = False
+        Me.chkBox_Sulfer.Enabled = False
+        Me.chkbxNtermEthyl.Enabled = False
+        Me.chbUserDefinedMass.Checked = False
+        Me.chkBox_Sulfer.Checked = False
+        Me.chkbxNtermEthyl.Checked = False
+        Me.rdbC12diethyl.Enabled = False
+        Me.rdbC13diethyl.Enabled = False
+        Me.chkbxCtermAmidation.Enabled = False
+        Me.Chb_Acetylation.Enabled = False
+        Me.chbMoxidized.Enabled = False
+        Me.chb_Deamidation.Enabled = False
+        Me.chb_G0F.Enabled = False
+        Me.chb_O_glycan.Enabled = False
+        Me.chb_Hexose.Enabled = False
+        Me.chb_HexNAc_number.Enabled = False
+        Me.chb_G1F_number.Enabled = False
+        Me.chb_G2F_number.Enabled = False
+        Me.chb_Q_Deamidation.Enabled = False
+        Me.txb_deamid_N_number.Enabled = False
+        Me.txb_G0F_number.Enabled = False
+        Me.txb_M_ox_number.Enabled = False
+        Me.txb_deamid_Q_number.Enabled = False
+        Me.txb_G1F_number.Enabled = False
+        Me.txb_G2F_number.Enabled = False
+        Me.txb_O_link_number.Enabled = False
+        Me.txb_HexNAc_number.Enabled = False
+        Me.txbAlert.Visible = True
+        Me.txbIons.Clear()
+    End Sub
+    ''' <summary>
+    ''' Re-enables the modifier checkboxes, glycan site buttons and labels. The count text boxes,
+    ''' txbUserResidue and the diethyl radio buttons are not re-enabled here.
+    ''' </summary>
+    Private Sub InitialConditionsMass()
+        Me.chkBox_Glycan_A.Enabled = True
+        Me.chkBox_Glycan_B.Enabled = True
+        Me.chkPyroGlutamate.Enabled = True
+        Me.txbAlert.Visible = False
+        Me.rdb_N_A.Enabled = True
+        Me.rdb_S_A.Enabled = True
+        Me.rdb_T_A.Enabled = True
+        Me.rdb_N_B.Enabled = True
+        Me.rdb_S_B.Enabled = True
+        Me.rdb_T_B.Enabled = True
+        Me.chbUserDefinedMass.Enabled = True
+        Me.chkBox_Sulfer.Enabled = True
+        Me.chkbxNtermEthyl.Enabled = True
+        Me.Label1.Enabled = True
+        Me.Label8.Enabled = True
+        Me.Label9.Enabled = True
+        Me.Label10.Enabled = True
+        Me.Label11.Enabled = True
+        Me.Label12.Enabled = True
+        Me.Label13.Enabled = True
+        Me.Label14.Enabled = True
+        Me.chkbxCtermAmidation.Enabled = True
+        Me.Chb_Acetylation.Enabled = True
+        Me.chbMoxidized.Enabled = True
+        Me.chb_Deamidation.Enabled = True
+        Me.chb_G0F.Enabled = True
+        Me.chb_O_glycan.Enabled = True
+        Me.chb_Hexose.Enabled = True
+        Me.chb_HexNAc_number.Enabled = True
+        Me.chb_G1F_number.Enabled = True
+        Me.chb_G2F_number.Enabled = True
+        Me.chb_Q_Deamidation.Enabled = True
+    End Sub
+
+    Private Sub IIsoleucineToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IIsoleucineToolStripMenuItem.Click
+
+    End Sub
+
+    Private Sub PProlineToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PProlineToolStripMenuItem.Click
+
+    End Sub
+
+    Private Sub YTyrosineToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YTyrosineToolStripMenuItem.Click
+
+    End Sub
+
+    Private Sub ToolStripTextBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripTextBox2.Click
+
+    End Sub
+
+    Private Sub TemplateMassCalc1_MdiChildActivate(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+    'External Calculation
+    'Start uncertainty calculation 
+    Private Sub btnStdU_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStdU.Click
+        'Don't allow uncertainty calculations using Organic source Average mass 
+        If (Not rdb_biological_element.Checked) Then
+            Call Enable_Running()
+            Me.txbSequence.Enabled = False
+            If (BackgroundWorker1.IsBusy <> True) Then
+                ' Start the asynchronous operation.
+                BackgroundWorker1.RunWorkerAsync()
+            End If
+        Else
+            System.Windows.Forms.MessageBox.Show("Unable to perform Uncertainty calculation using Organic Source Average mass option")
+        End If
+    End Sub
+    Private Sub Enable_Running()
+        running_label.Visible = True
+    End Sub
+    Private Sub txbIons_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txbIons.TextChanged
+
+    End Sub
+
+    Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
+        Dim elementCount As NumberOfElements
+        Dim residueElements As NumberOfElements
+        Dim SanitizedSeq As SeqCarrier
+        Dim n As Integer
+        Dim iterator As Integer
+        Dim Semi_totaly As Integer
+        Dim Semi_totalY2 As Integer
+        Dim tempstring As String = ""
+        Dim NumberOfMolecules As Integer = 0
+        Dim i As Double = 0
+        Dim mass_array1(10) As Double
+        Dim j As Double = 0
+        Dim Total_element_cnt As Integer = 0
+        Dim Se_ele As Double = 0
+        Dim crbn_str As String
+        Dim hydro_str As String
+        Dim oxygen_str As String
+        Dim nitro_str As String
+        Dim sulfur_str As String
+        Dim sele_str As String
+        Dim H_mono As Double
+        Dim C_mono As Double
+        Dim O_mono As Double
+        Dim N_mono As Double
+        Dim S_mono As Double
+        Dim Se_avg As Double
+        Dim p_avg As Double
+        Dim Se_mono As Double
+        Dim Se_mono_78 As Double
+        Dim H_sd As Double
+        Dim C_sd As Double
+        Dim O_sd As Double
+        Dim N_sd As Double
+        Dim s_sd As Double
+        Dim Se_ave_ele As Double
+        Dim p_sd As Double
+        Dim Se_sd As Double
+        Dim Se_sd_78 As Double
+        Dim H_min As Double
+        Dim H_avg As Double
+        Dim C_min As Double
+        Dim C_avg As Double
+        Dim O_min As Double
+        Dim O_avg As Double
+        Dim N_min As Double
+        Dim N_avg As Double
+        Dim S_min As Double
+        Dim S_avg As Double
+        Dim S_auto_sd As Double
+        Dim H_pick As Double
+        Dim C_pick As Double
+        Dim N_pick As Double
+        Dim O_pick As Double
+        Dim S_pick As Double
+        Dim Se_pick As Double
+        Dim P_pick As Double
+        Dim Se80_pick As Double
+        Dim Se78_pick As Double
+
+        crbn_str = "C"
+        hydro_str = "H"
+        oxygen_str = "O"
+        nitro_str = "N"
+        sulfur_str = "S"
+        sele_str = "Se"
+
+        H_mono = 0
+        C_mono = 0
+        O_mono = 0
+        N_mono = 0
+        S_mono = 0
+        Se_avg = 0
+        p_avg = 0
+        ' The Se-80 and Se-78 masses are set here and not only in the monoisotopic block. The Se80
+        ' and Se78 samples use them in average mode as well.
+        Se_mono = 79.9165218
+        Se_mono_78 = 77.91730928
+
+        H_sd = 0
+        C_sd = 0
+        O_sd = 0
+        N_sd = 0
+        s_sd = 0
+        Se_ave_ele = 0
+        p_sd = 0
+        Se_sd = 0.00000065
+        Se_sd_78 = 0.0000001
+
+        'lower and upper limits of the atomic mass ranges
+        H_min = 1.00784
+        H_avg = 1.00811
+        C_min = 12.0096
+        C_avg = 12.0116
+        O_min = 15.99903
+        O_avg = 15.99977
+        N_min = 14.00643
+        N_avg = 14.00728
+        S_min = 32.059
+        S_avg = 32.076
+        S_auto_sd = 0.00364
+
+        Semi_totaly = 0
+        Semi_totalY2 = 0
+
+        H_pick = 0
+        C_pick = 0
+        N_pick = 0
+        O_pick = 0
+        S_pick = 0
+        Se_pick = 0
+        P_pick = 0
+        Se80_pick = 0
+        Se78_pick = 0
+
+        ' Monte Carlo sample count. ReDim to N-1 gives exactly N slots, indexed 0 to N-1.
+        NumberOfMolecules = 100000
+        'redimension the total element arrays
+        ReDim mass_array1(NumberOfMolecules - 1)
+        SanitizedSeq = SanitizeSequence(Me.txbSequence.Text, False, False)
+
+        ' Walks the sequence one character at a time (1-based), uppercased before the formula
+        ' lookup.
+        For n = 1 To Len(LTrim(SanitizedSeq.txtSStext))
+            tempstring = UCase(Strings.Right(Strings.Left(LTrim(SanitizedSeq.txtSStext), n), 1))
+
+            residueElements = GetFormula(tempstring)
+
+            'summate all individual elements
+            elementCount.intCarbon += residueElements.intCarbon
+            elementCount.intHydrogen += residueElements.intHydrogen
+            elementCount.intNitrogen += residueElements.intNitrogen
+            elementCount.intOxygen += residueElements.intOxygen
+            elementCount.intSulfur += residueElements.intSulfur
+            elementCount.intSelenium += residueElements.intSelenium
+            elementCount.intSelenium78 += residueElements.intSelenium78
+            elementCount.intSelenium80 += residueElements.intSelenium80
+            elementCount.intPhosphorus += residueElements.intPhosphorus
+
+            ' "&" and "^" are counted here to drive the terminal correction below. Their own
+            ' formulas are still added above.
+            If tempstring = "&" Then
+                Semi_totaly = Semi_totaly + 1
+            End If
+            If tempstring = "^" Then
+                Semi_totalY2 = Semi_totalY2 + 1
+            End If
+        Next n
+
+        ' correct the total formula (i.e. clean up with respect to the N-term, C-term and side chain functional groups)
+
+        'normal peptide: N-term is H (one extra hydrogen) C-term is OH (one extra hydrogen, one extra oxygen). Will also be adjusting for extra H in Y2.
+        elementCount.intHydrogen += (Semi_totaly + 1) * 3 - Semi_totalY2 * 1 '3 H extra (for total peptide only) minus extra H in Y2
+        ' Every "&" adds another 3 H and 3 O on top of the base 3. For example, one "&" and no "^"
+        ' adds 6 H and 6 O, and no "&" with one "^" adds 2 H and 3 O.
+        elementCount.intOxygen += (Semi_totaly + 1) * 3
+
+
+        'Select between average and monoisotopic values
+        If RdbAverageMass.Checked Then
+            Se_avg = 78.971
+            p_avg = 30.973761998
+            Se_ave_ele = 0.004
+            p_sd = 0.0000000025
+        End If
+
+        ' With C_sd = 0, every carbon sample is exactly 12. The other monoisotopic SDs are tiny,
+        ' so the spread comes mostly from the counts.
+        If RdbMonoisotopicMass.Checked Then
+            H_mono = 1.00782503223
+            C_mono = 12
+            O_mono = 15.99491461957
+            N_mono = 14.00307400443
+            S_mono = 31.9720711744
+            Se_mono = 79.9165218           'most abundant isotope in mass
+            Se_mono_78 = 77.91730928
+            p_avg = 30.97376199842
+            H_sd = 0.000000000045
+            C_sd = 0
+            O_sd = 0.000000000085
+            N_sd = 0.0000000001
+            s_sd = 0.0000000007
+            p_sd = 0.00000000035
+        End If
+
+        For iterator = 0 To NumberOfMolecules - 1
+            'Average Mass Calculation
+            If RdbAverageMass.Checked Then
+                C_pick = UniformPick(C_min, C_avg)
+                H_pick = UniformPick(H_min, H_avg)
+                N_pick = UniformPick(N_min, N_avg)
+                O_pick = UniformPick(O_min, O_avg)
+                S_pick = UniformPick(S_min, S_avg)
+                Se_pick = GaussPick(Se_avg, Se_ave_ele)
+                P_pick = GaussPick(p_avg, p_sd)
+                Se80_pick = GaussPick(Se_mono, Se_sd)
+                Se78_pick = GaussPick(Se_mono_78, Se_sd_78)
+            End If
+
+            'monoisotopic mass calculation
+            If RdbMonoisotopicMass.Checked Then
+                C_pick = GaussPick(C_mono, C_sd)
+                H_pick = GaussPick(H_mono, H_sd)
+                N_pick = GaussPick(N_mono, N_sd)
+                O_pick = GaussPick(O_mono, O_sd)
+                S_pick = GaussPick(S_mono, s_sd)
+                Se_pick = GaussPick(Se_mono, Se_sd)
+                P_pick = GaussPick(p_avg, p_sd)
+                Se80_pick = GaussPick(Se_mono, Se_sd)
+                Se78_pick = GaussPick(Se_mono_78, Se_sd_78)
+            End If
+
+            mass_array1(iterator) = elementCount.intCarbon * C_pick
+            ' The mass weights one hydrogen fewer than intHydrogen holds.
+            mass_array1(iterator) += (elementCount.intHydrogen - 1) * H_pick
+            mass_array1(iterator) += elementCount.intNitrogen * N_pick
+            mass_array1(iterator) += elementCount.intOxygen * O_pick
+            mass_array1(iterator) += elementCount.intSulfur * S_pick
+            mass_array1(iterator) += elementCount.intSelenium * Se_pick
+            mass_array1(iterator) += elementCount.intPhosphorus * P_pick
+            mass_array1(iterator) += elementCount.intSelenium80 * Se80_pick
+            mass_array1(iterator) += elementCount.intSelenium78 * Se78_pick
+            ' The first loop fills 0 to 80 percent of the bar: iterator/(1.25N)*100, so iterator =
+            ' N-1 gives about 80.
+            BackgroundWorker1.ReportProgress((iterator / (1.25 * NumberOfMolecules)) * 100)
+        Next
+
+        Dim sum As Double = 0
+        Dim ammedns As Double = 0
+        Dim Total_molecule_cnt As Double = 0
+        Dim sumOfSquares As Double = 0
+        Dim StdDev As Double = 0
+        Dim averagey2 As Double = 0
+        Dim averagey3 As Double = 0
+
+        For n = 0 To NumberOfMolecules - 1
+            sum += mass_array1(n)
+            Total_molecule_cnt += 1
+            ' The second loop continues from 80: 0.8 + n/(5N), which approaches 100 at n = N-1.
+            ' Values must stay within 0 to 100 for the progress bar.
+            BackgroundWorker1.ReportProgress((0.8 + n / (5 * NumberOfMolecules)) * 100)
+
+        Next n
+        'average mass of molecules
+        ammedns = sum / Total_molecule_cnt
+
+        For n = 0 To NumberOfMolecules - 1
+
+            sumOfSquares += (mass_array1(n) - ammedns) * (mass_array1(n) - ammedns)
+            BackgroundWorker1.ReportProgress(100)
+        Next n
+        'standard deviation of the mass
+        StdDev = Math.Sqrt(sumOfSquares / (Total_molecule_cnt - 1))
+
+        ' The reported uncertainty is twice the standard deviation of the sampled masses.
+        e.Result = StdDev * 2
+
+        'Reset all elements
+        elementCount.intCarbon = 0
+        elementCount.intHydrogen = 0
+        elementCount.intNitrogen = 0
+        elementCount.intOxygen = 0
+        elementCount.intSulfur = 0
+        elementCount.intSelenium = 0
+        elementCount.intSelenium78 = 0
+        elementCount.intSelenium80 = 0
+        elementCount.intPhosphorus = 0
+
+        Semi_totaly = 0
+        Semi_totalY2 = 0
+
+        ' Puts the bar back to zero before the completion handler writes the final status.
+        BackgroundWorker1.ReportProgress(0)
+
+    End Sub
+    ''' <summary>
+    ''' Maps a value r from UniformRandomNumber onto the interval. For H with r = 0.5: 1.00784 + 0.5
+    ''' * (1.00811 - 1.00784) = 1.007975.
+    ''' </summary>
+    Private Function UniformPick(ByVal lower_limit As Double, ByRef upper_limit As Double) As Double
+        Dim Mean As Double
+
+        Randomize() 'have to have to randomize the seed
+        Mean = (upper_limit - lower_limit) * UniformRandomNumber() + lower_limit
+
+        UniformPick = Mean
+
+    End Function
+
+    ''' <summary>
+    ''' Marsaglia polar method: returns a normal sample with the given mean and SD.
+    ''' </summary>
+    Private Function GaussPick(ByVal Mean As Double, ByVal Sd As Double) As Double
+
+        Dim x As Double
+        Dim y As Double
+        Dim w As Double
+        Dim Result As Double
+        Dim pi As Double
+
+        pi = 4 * Math.Atan(1)
+        w = 1
+
+        Randomize() 'have to have to randomize the seed
+
+        ' Points are drawn in the square from -1 to 1 and rejected until they fall strictly inside
+        ' the unit circle, so w < 1 and the log is negative.
+        Do While w >= 1
+
+            x = 2 * UniformRandomNumber() - 1
+
+            y = 2 * UniformRandomNumber() - 1
+
+            w = (x ^ 2 + y ^ 2)
+
+        Loop
+
+        ' With x = 0.6 and y = 0: w = 0.36 and Result = sqrt(-2 ln 0.36 / 0.36), which is about
+        ' 2.382. Result * x is about 1.429 standard deviations. Only the x value is used; the y
+        ' value is discarded.
+        Result = Math.Sqrt(-2 * Math.Log(w) / w)
+
+        GaussPick = Result * x * Sd + Mean
+
+    End Function
+
+    Private Sub BackgroundWorker1_ProgressChanged(ByVal sender As System.Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles BackgroundWorker1.ProgressChanged
+        ' Runs on the UI thread, so touching the controls here is allowed. The percentage must be
+        ' within the bar's Minimum and Maximum.
+        ProgressBar1.Value = e.ProgressPercentage
+        running_label.Text = "Running"
+
+    End Sub
+
+    Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+
+        ' Only the success branch re-enables txbSequence. After a cancel or an error it stays
+        ' disabled.
+        If (e.Cancelled = True) Then
+            ' Handle the case where the user canceled 
+            ' the operation.
+            ' Note that due to a race condition in 
+            ' the DoWork event handler, the Cancelled
+            ' flag may not have been set, even though
+            ' CancelAsync was called.
+            running_label.Text = "Processing Cancelled"
+            BackgroundWorker1.CancelAsync()
+
+        ElseIf (Not (e.Error Is Nothing)) Then
+            ' Handle the case where an exception was thrown.
+            MessageBox.Show(e.Error.Message)
+        Else
+            ' Finally, handle the case where the operation 
+            ' succeeded.
+
+            running_label.Text = "Run Completed "
+            ' Shown with 15 decimals because the monoisotopic uncertainties are very small.
+            txbUout.Text = FormatNumber(e.Result, 15)
+            txbSequence.Enabled = True
+            ' After a successful run this button cannot start another one until it is enabled
+            ' again.
+            btnStdU.Enabled = False
+            btnStdU.BackColor = Color.WhiteSmoke
+            btnFindMass.Focus()
+        End If
+
+    End Sub
+
+    Private Sub chkbxCtermAmidation_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkbxCtermAmidation.CheckedChanged
+        ClearOutputText()
+        btnFindMass.Focus()
+    End Sub
+
+    Private Sub CheckBox1_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chbMoxidized.CheckedChanged
+
+        ' Both states blank the count and clear the output, so a stale oxidation number never
+        ' carries into the next calculation.
+        If (chbMoxidized.Checked = True) Then
+            txb_M_ox_number.Enabled = True
+            ClearOutputText()
+            txb_M_ox_number.Text = ""
+        Else
+            txb_M_ox_number.Enabled = False
+            ClearOutputText()
+            txb_M_ox_number.Text = ""
+        End If
+        btnFindMass.Focus()
+    End Sub
+    Private Sub txb_deamid_N_number_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txb_deamid_N_number.TextChanged
+        ClearOutputText()
+    End Sub
+
+    Private Sub chb_Deamidation_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chb_Deamidation.CheckedChanged
+
+        ' Both states reset the count to "0" and clear the output; only Enabled differs.
+        If (chb_Deamidation.Checked = True) Then
+            txb_deamid_N_number.Enabled = True
+            ClearOutputText()
+            txb_deamid_N_number.Text = "0"
+        Else
+            txb_deamid_N_number.Enabled = False
+            ClearOutputText()
+            txb_deamid_N_number.Text = "0"
+        End If
+        btnFindMass.Focus()
+    End Sub
+
+    Private Sub txb_M_ox_number_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txb_M_ox_number.TextChanged
+        ClearOutputText()
+    End Sub
+
+    Private Sub chkBox_Glycan_C_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkBox_Glycan_C.CheckedChanged
+        ' Checking glycan C enables its composition boxes and site group; unchecking disables
+        ' them. The output is cleared either way.
+        If (chkBox_Glycan_C.Checked) Then
+            txb_Mannose_C.Enabled = True
+            txb_Galactose_C.Enabled = True
+            txb_Fucose_C.Enabled = True
+            txb_Sialic_C.Enabled = True
+            txb_Nacetyl_C.Enabled = True
+            txb_GalN_C.Enabled = True
+            txb_Glucose_C.Enabled = True
+            txb_Neu5Gc_C.Enabled = True
+            grBox_NST_C.Enabled = True
+
+            ClearOutputText()
+        Else
+            txb_Mannose_C.Enabled = False
+            txb_Galactose_C.Enabled = False
+            txb_Fucose_C.Enabled = False
+            txb_Sialic_C.Enabled = False
+            txb_Nacetyl_C.Enabled = False
+            txb_GalN_C.Enabled = False
+            txb_Glucose_C.Enabled = False
+            txb_Neu5Gc_C.Enabled = False
+            grBox_NST_C.Enabled = False
+            If (rdb_N_A.Checked) Then
+                rdb_N_A.Checked = True
+            End If
+            If (rdb_S_A.Checked) Then
+                rdb_S_A.Checked = True
+            End If
+            If (rdb_T_A.Checked) Then
+                rdb_T_A.Checked = True
+            End If
+            ClearOutputText()
+        End If
+        grBox_NST_C.Focus()
+    End Sub
+End Class
