@@ -1,7 +1,7 @@
 Partial Public Class TemplateMassCalc1
     Inherits System.Windows.Forms.Form
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs)
+    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Starting on average mass means product ions are not listed until monoisotopic mass is
         ' chosen.
@@ -117,11 +117,13 @@ Partial Public Class TemplateMassCalc1
                     chkBox_Sulfer.Checked = True Or _
                     chbMoxidized.Checked = True Or _
                     chb_Deamidation.Checked = True Or _
+                    chb_Q_Deamidation.Checked = True Or _
                     chb_G0F.Checked = True Or _
                     chb_G1F_number.Checked = True Or _
                     chb_G2F_number.Checked = True Or _
                     chb_O_glycan.Checked = True Or _
-                    chb_Hexose.Checked = True) Then
+                    chb_Hexose.Checked = True Or _
+                    chb_HexNAc_number.Checked = True) Then
                 ' Reached only when the sequence has no "&" and none of the listed modification
                 ' boxes is checked; a new unlocalized modification needs its checkbox added to
                 ' that test, or ions would be listed without it.
