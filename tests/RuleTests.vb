@@ -1,0 +1,105 @@
+''' <summary>
+''' The rules, branches and error paths that the jobs rest on, through the main form.
+''' </summary>
+Public Class RuleTests
+
+    Private Const NotLocalized As String = "Product ions are not displayed when selected modifications are not localized to specific residues in the sequence or when multisubunit sequences are input."
+
+    ''' <summary>Find Mass with monoisotopic mass; returns the dialogs' titles once the results are seen empty.</summary>
+    Private Shared Function Refused(sequence As String, setOptions As Action(Of TemplateMassCalc1)) As List(Of String)
+        Using w As New Window()
+            w.Form.RdbMonoisotopicMass.Checked = True
+            setOptions(w.Form)
+            w.FindMass(sequence)
+            Assert.Equal({"", ""}, {w.Form.txbMass.Text, w.Form.txbIons.Text})
+            Return w.Titles
+        End Using
+    End Function
+
+    ''' <summary>Find Mass with monoisotopic mass; returns what the ion box shows.</summary>
+    Private Shared Function Ions(sequence As String, setOptions As Action(Of TemplateMassCalc1)) As String
+        Using w As New Window()
+            w.Form.RdbMonoisotopicMass.Checked = True
+            setOptions(w.Form)
+            w.FindMass(sequence)
+            Assert.NotEqual("", w.Form.txbMass.Text)
+            Return w.Form.txbIons.Text
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub InputChecksShowTheirMessageAndLeaveTheResultsEmpty()
+        Assert.Equal({"Sequence is Missing"}, Refused("", Sub(f) Return))
+        Assert.Equal({"Error:  Unknown residue code.", "Sequence is Missing"}, Refused("PEP-TIDE", Sub(f) Return))
+        ' "No methionine or tryptophan residues are present in sequence" has no title.
+        Assert.Equal({""}, Refused("PEPTIDE", Sub(f) Window.Count(f.chbMoxidized, f.txb_M_ox_number, "1")))
+        Assert.Equal({"Missing residue code"}, Refused("PEPTIDE", Sub(f) f.chkBox_Glycan_A.Checked = True))
+        Assert.Equal({"Not enough deamidation sites"}, Refused("NK", Sub(f) Window.Count(f.chb_Deamidation, f.txb_deamid_N_number, "2")))
+    End Sub
+
+    <Fact>
+    Public Sub IonTableIsWithheldForAverageMassComplexesAndCountsNotLocalized()
+        Using w As New Window()
+            w.FindMass("PEPTIDE")
+            Assert.Equal("Product ions are only displayed when the monoisotopic mass selection is active", w.Form.txbIons.Text)
+        End Using
+        Assert.Equal(NotLocalized, Ions("PEPTIDE&GG", Sub(f) Return))
+        Assert.Equal(NotLocalized, Ions("PEPQTIDE", Sub(f) Window.Count(f.chb_Q_Deamidation, f.txb_deamid_Q_number, "1")))
+        Assert.Equal(NotLocalized, Ions("PEPTIDE", Sub(f) Window.Count(f.chb_HexNAc_number, f.txb_HexNAc_number, "1")))
+    End Sub
+
+    <Fact>
+    Public Sub PyroGlutamateOnlyAtAChainStart()
+        ' PEPTIDE plus QK less NH3: the Q after "&" starts a chain.
+        Assert.Equal(1056.49752, Window.MonoisotopicMass("PEPTIDE&QK", Sub(f) f.chkPyroGlutamate.Checked = True), 5)
+        Assert.Equal({"Option not relevant", "Sequence is Missing"}, Refused("AQPEPTIDE", Sub(f) f.chkPyroGlutamate.Checked = True))
+        Assert.Equal({"Error in ^ location in sequence", "Sequence is Missing"}, Refused("PE^PTIDE", Sub(f) Return))
+    End Sub
+
+    <Fact>
+    Public Sub UserResidueBNeedsItsOptionAndItsMass()
+        ' "Invalid residue code: B" has no title.
+        Assert.Equal({"", "Sequence is Missing"}, Refused("PEPTIDEB", Sub(f) Return))
+        Assert.Equal({"Mass for B code is missing"}, Refused("PEPTIDEB", Sub(f)
+                                                                            f.chbUserDefinedMass.Checked = True
+                                                                            f.txbUserResidue.Text = "S"
+                                                                        End Sub))
+    End Sub
+
+    <Fact>
+    Public Sub AverageMassUsesTheChosenElementSetAndThreeDecimalsWithSulfur()
+        Using w As New Window()
+            w.FindMass("PEPTIDE")
+            Assert.Equal("799.82206", w.Form.txbMass.Text)
+            w.FindMass("MPEPTIDE")
+            Assert.Equal("931.021", w.Form.txbMass.Text)
+            w.Form.rdb_biological_element.Checked = True
+            w.FindMass("PEPTIDE")
+            Assert.Equal("799.82654", w.Form.txbMass.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ChangingAnInputClearsTheResults()
+        Using w As New Window()
+            w.FindMass("PEPTIDE")
+            w.Form.ckbN15.Checked = True
+            Assert.Equal({"", ""}, {w.Form.txbMass.Text, w.Form.txbmz6.Text})
+            w.FindMass("PEPTIDE")
+            w.Form.txbSequence.Text = "PEPTIDES"
+            Assert.Equal("", w.Form.txbMass.Text)
+            Assert.False(w.Form.btnStdU.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UncertaintyIsNotAvailableWithTheOrganicSourceSet()
+        Using w As New Window()
+            w.Form.rdb_biological_element.Checked = True
+            w.FindMass("PEPTIDE")
+            Assert.False(w.Form.btnStdU.Enabled)
+            Assert.Equal("Not available with Organic Source", w.Form.btnStdU.Text)
+        End Using
+    End Sub
+
+End Class
