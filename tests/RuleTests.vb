@@ -7,10 +7,7 @@ Public Class RuleTests
 
     ''' <summary>Find Mass with monoisotopic mass; returns the dialogs' titles once the results are seen empty.</summary>
     Private Shared Function Refused(sequence As String, setOptions As Action(Of TemplateMassCalc1)) As List(Of String)
-        Using w As New Window()
-            w.Form.RdbMonoisotopicMass.Checked = True
-            setOptions(w.Form)
-            w.FindMass(sequence)
+        Using w = Window.Monoisotopic(sequence, setOptions)
             Assert.Equal({"", ""}, {w.Form.txbMass.Text, w.Form.txbIons.Text})
             Return w.Titles
         End Using
@@ -18,10 +15,7 @@ Public Class RuleTests
 
     ''' <summary>Find Mass with monoisotopic mass; returns what the ion box shows.</summary>
     Private Shared Function Ions(sequence As String, setOptions As Action(Of TemplateMassCalc1)) As String
-        Using w As New Window()
-            w.Form.RdbMonoisotopicMass.Checked = True
-            setOptions(w.Form)
-            w.FindMass(sequence)
+        Using w = Window.Monoisotopic(sequence, setOptions)
             Assert.NotEqual("", w.Form.txbMass.Text)
             Return w.Form.txbIons.Text
         End Using

@@ -42,12 +42,18 @@ Friend NotInheritable Class Window
         box.Text = value
     End Sub
 
+    ''' <summary>Opens the form, chooses monoisotopic mass, lets setOptions set the form and presses Find Mass.</summary>
+    Friend Shared Function Monoisotopic(sequence As String, setOptions As Action(Of TemplateMassCalc1)) As Window
+        Dim w As New Window()
+        w.Form.RdbMonoisotopicMass.Checked = True
+        setOptions(w.Form)
+        w.FindMass(sequence)
+        Return w
+    End Function
+
     ''' <summary>The monoisotopic mass that Find Mass shows once setOptions has set the form.</summary>
     Friend Shared Function MonoisotopicMass(sequence As String, setOptions As Action(Of TemplateMassCalc1)) As Double
-        Using w As New Window()
-            w.Form.RdbMonoisotopicMass.Checked = True
-            setOptions(w.Form)
-            w.FindMass(sequence)
+        Using w = Monoisotopic(sequence, setOptions)
             Assert.Empty(w.Titles)
             Return w.Mass
         End Using
