@@ -23,9 +23,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub FindMassGivesTheMassAndMzOfOneToSixCharges()
-        Using w As New Window()
-            w.Form.RdbMonoisotopicMass.Checked = True
-            w.FindMass("PEPTIDE")
+        Using w = Window.Monoisotopic("PEPTIDE", Sub(f) Return)
             With w.Form
                 Assert.Equal({"799.35996", "800.36724", "400.68726", "267.46060", "200.84727", "160.87927", "134.23394"}, {.txbMass.Text, .txbmz1.Text, .txbmz2.Text, .txbmz3.Text, .txbmz4.Text, .txbmz5.Text, .txbmz6.Text})
             End With
@@ -35,17 +33,16 @@ Public Class JobTests
 
     <Fact>
     Public Sub FindMassListsTheProductIonsForMonoisotopicMass()
-        Using w As New Window()
-            w.Form.RdbMonoisotopicMass.Checked = True
-            w.FindMass("PEPTIDE")
+        Using w = Window.Monoisotopic("PEPTIDE", Sub(f) Return)
             Dim rows = w.Form.txbIons.Lines.Where(Function(r) r <> "").ToArray()
             Assert.Equal(8, rows.Length)
             ' Row 4: b(1+) to b(3+) and c(1+) of PEPT, then y(1+) to y(3+), z-CID and z-ETD of TIDE.
             Dim cells = rows(4).Split(ControlChars.Tab).Select(Function(cell) cell.Trim()).ToArray()
             Assert.Equal({"4", "PEPT", "4", "TIDE"}, {cells(0), cells(5), cells(6), cells(12)})
-            Dim expected = {425.20308, 213.10518, 142.40588, 442.22962, 0, 0, 477.21912, 239.1132, 159.74456, 460.19312, 461.2004}
-            For i = 1 To 11
-                If expected(i - 1) <> 0 Then Assert.Equal(expected(i - 1), Double.Parse(cells(i)), 5)
+            Dim expected = {425.20308, 213.10518, 142.40588, 442.22962, 477.21912, 239.1132, 159.74456, 460.19312, 461.2004}
+            Dim columns = {1, 2, 3, 4, 7, 8, 9, 10, 11}
+            For i = 0 To 8
+                Assert.Equal(expected(i), Double.Parse(cells(columns(i))), 5)
             Next
         End Using
     End Sub
