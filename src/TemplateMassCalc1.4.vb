@@ -419,6 +419,7 @@ Partial Public Class TemplateMassCalc1
                         Exit Function
                     End If
                     strSourceString = strSourceString & "?"
+                    strPrevious = ""
                 Case "~"                                ' Deoxy-Hexose Square
                     If chkBox_Glycan_B.Checked = False Then
                         MessageBox.Show("Invalid residue code: " & strInput)
@@ -447,27 +448,27 @@ Partial Public Class TemplateMassCalc1
                     End If
 
                 Case "["                                ' Left side bracket (delineating sugar group within a sequence)
-                    strSourceString = "["
+                    strSourceString = strSourceString & "["
                     strPrevious = ""
 
                 Case "<"                                ' Left side Angle bracket (delineating sugar group within a sequence)
-                    strSourceString = "<"
+                    strSourceString = strSourceString & "<"
                     strPrevious = ""
 
                 Case "/"                                ' Slash divider between rearranged sequence and variably linked modified end cap, programmed ions and parent ions in peaks file
-                    strSourceString = "/"
+                    strSourceString = strSourceString & "/"
                     strPrevious = ""
 
                 Case "}"                                ' Right side bracket (delineating sugar group within a sequence)
-                    strSourceString = "}"
+                    strSourceString = strSourceString & "}"
                     strPrevious = ""
 
                 Case "("                                ' Left parenthesis (delineating rearranged amino acid segment or to define a concept or insertion of color-forming dye for gels on peaks files)
-                    strSourceString = "("
+                    strSourceString = strSourceString & "("
                     strPrevious = ""
 
                 Case ")"                                ' Right parenthesis (delineating rearranged amino acid segment or to define a concept or insertion of color-forming dye for gels on peaks files)
-                    strSourceString = ")"
+                    strSourceString = strSourceString & ")"
                     strPrevious = ""
 
                 ' The symbols from here on are reserved for other notations and are not accepted

@@ -145,7 +145,7 @@ Partial Public Class TemplateMassCalc1
 
             'adjust N15 amounts for K (and R if not random K) on to the peptide for
             'the calculations below
-            If strPyroGtest = "K" Or strPyroGtest = "R" And _
+            If (strPyroGtest = "K" Or strPyroGtest = "R") And _
             ckbN15.Checked = False Then
                 'minus N15 amount of mass
                 If chbRandK.Checked = False Then
@@ -174,7 +174,7 @@ Partial Public Class TemplateMassCalc1
                 pminusN15 = 15.0001088982
             End If
 
-            If strIonPart2 = "K" Or strPyroGtest = "R" And _
+            If (strIonPart2 = "K" Or strIonPart2 = "R") And _
             ckbN15.Checked = False Then
                 'minus N15 amount of mass
                 If chbRandK.Checked = False Then

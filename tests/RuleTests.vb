@@ -21,6 +21,12 @@ Public Class RuleTests
         End Using
     End Function
 
+    ''' <summary>The ion in the given column of the table's row whose b (columns up to 5) or y sequence is fragment.</summary>
+    Private Shared Function Ion(table As String, fragment As String, column As Integer) As Double
+        Dim rows = table.Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(r) r.Split(ControlChars.Tab).Select(Function(cell) cell.Trim()).ToArray())
+        Return Double.Parse(rows.Single(Function(cells) cells.Length > 12 AndAlso cells(If(column <= 5, 5, 12)) = fragment)(column))
+    End Function
+
     <Fact>
     Public Sub InputChecksShowTheirMessageAndLeaveTheResultsEmpty()
         Assert.Equal({"Sequence is Missing"}, Refused("", Sub(f) Return))
@@ -29,6 +35,8 @@ Public Class RuleTests
         Assert.Equal({""}, Refused("PEPTIDE", Sub(f) Window.Count(f.chbMoxidized, f.txb_M_ox_number, "1")))
         Assert.Equal({"Missing residue code"}, Refused("PEPTIDE", Sub(f) f.chkBox_Glycan_A.Checked = True))
         Assert.Equal({"Not enough deamidation sites"}, Refused("NK", Sub(f) Window.Count(f.chb_Deamidation, f.txb_deamid_N_number, "2")))
+        ' "[" is a residue code, single-oxidized methionine: the G typed before it stays.
+        Assert.Equal(350.16239, Window.MonoisotopicMass("G[K", Sub(f) Return), 5)
     End Sub
 
     <Fact>
@@ -47,7 +55,23 @@ Public Class RuleTests
         ' PEPTIDE plus QK less NH3: the Q after "&" starts a chain.
         Assert.Equal(1056.49752, Window.MonoisotopicMass("PEPTIDE&QK", Sub(f) f.chkPyroGlutamate.Checked = True), 5)
         Assert.Equal({"Option not relevant", "Sequence is Missing"}, Refused("AQPEPTIDE", Sub(f) f.chkPyroGlutamate.Checked = True))
+        ' The glycan code "?" ends the chain start that "&" opened.
+        Assert.Equal({"Option not relevant", "Sequence is Missing"}, Refused("GK&?QK", Sub(f)
+                                                                                   f.chkPyroGlutamate.Checked = True
+                                                                                   f.chkBox_Glycan_A.Checked = True
+                                                                               End Sub))
         Assert.Equal({"Error in ^ location in sequence", "Sequence is Missing"}, Refused("PE^PTIDE", Sub(f) Return))
+    End Sub
+
+    <Fact>
+    Public Sub LabelledProductIonsWeighTheNitrogenOfKAndROnlyUnderTheirOwnLabel()
+        ' 15N label: every nitrogen is 15N, K's included: the c ion GA takes K's nitrogen, the z ion KA loses it.
+        Dim table = Ions("GAKA", Sub(f) f.ckbN15.Checked = True)
+        Assert.Equal(149.08351, Ion(table, "GA", 4), 5)
+        Assert.Equal(203.11799, Ion(table, "KA", 10), 5)
+        ' 13C/15N R and K: the z ion loses the nitrogen of its own first residue, 15N only for R or K.
+        Assert.Equal(297.14381, Ion(Ions("SAMPLER", Sub(f) f.chbRandK.Checked = True), "ER", 10), 5)
+        Assert.Equal(374.25046, Ion(Ions("GRKA", Sub(f) f.chbRandK.Checked = True), "RKA", 10), 5)
     End Sub
 
     <Fact>
