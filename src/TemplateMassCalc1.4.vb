@@ -505,6 +505,7 @@ Partial Public Class TemplateMassCalc1
                     SanitizeSequence.intCysCount = 0
                     strPrevious = ""
                     MessageBox.Show("Check for invalid residue code in sequence:   " & vbNewLine & vbTab & vbTab & strInput, "Error:  Unknown residue code.", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Function
 
                 Case "."                                ' period can substitute for a dash and translated as a dash
                     strSourceString = ""

@@ -401,11 +401,11 @@ Partial Public Class TemplateMassCalc1
                  strinstructions5 & strinstructions6 & strinstructions7, "Instructions for PELSALIO Mass Calculator")
     End Sub
     ''' <summary>
-    ''' Checking or unchecking 15N clears the R/K option. That option's handler clears 15N in turn,
-    ''' so the two are never left checked together.
+    ''' Checking 15N clears the R/K option, and checking R/K clears 15N, so the two are never left
+    ''' checked together and either one can be chosen straight from the other.
     ''' </summary>
     Private Sub ckbN15_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ckbN15.CheckedChanged
-        chbRandK.Checked = False
+        If ckbN15.Checked Then chbRandK.Checked = False
         ClearOutputText()
         btnFindMass.Focus()
     End Sub
@@ -453,10 +453,10 @@ Partial Public Class TemplateMassCalc1
     End Sub
 
     ''' <summary>
-    ''' The counterpart of the 15N handler: each change here clears ckbN15.
+    ''' The counterpart of the 15N handler: checking R/K clears ckbN15.
     ''' </summary>
     Private Sub chbRandK_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chbRandK.CheckedChanged
-        ckbN15.Checked = False
+        If chbRandK.Checked Then ckbN15.Checked = False
         ClearOutputText()
         btnFindMass.Focus()
     End Sub

@@ -73,6 +73,10 @@ Partial Public Class TemplateMassCalc1
                     ClearOutputText()
                     MessageBox.Show("Please enter desired number of methionine or tryptophon oxidations", "Missing Input")
                     Return False
+                ElseIf Not IsNumeric(txb_M_ox_number.Text) Then
+                    ClearOutputText()
+                    MessageBox.Show("Please only enter numbers.", "Non-numeric input")
+                    Return False
                 ElseIf CInt(txb_M_ox_number.Text) < 1 Then
                     MessageBox.Show("Input desired number of methionine or tryptophon oxidations.", "Missing Input")
                     Return False
@@ -89,6 +93,10 @@ Partial Public Class TemplateMassCalc1
                 ElseIf txb_deamid_Q_number.Text = "" Or txb_deamid_Q_number.Text = " " Then
                     ClearOutputText()
                     MessageBox.Show("Please enter desired number of glutamine deamidations", "Missing Input")
+                    Return False
+                ElseIf Not IsNumeric(txb_deamid_Q_number.Text) Then
+                    ClearOutputText()
+                    MessageBox.Show("Please only enter numbers.", "Non-numeric input")
                     Return False
                 ElseIf CInt(txb_deamid_Q_number.Text) < 1 Then
                     MessageBox.Show("Input desired number of glutamine deamidations.", "Missing Input")
@@ -107,10 +115,14 @@ Partial Public Class TemplateMassCalc1
                     ClearOutputText()
                     MessageBox.Show("Please enter desired number of asparagine deamidations", "Missing Input")
                     Return False
+                ElseIf Not IsNumeric(txb_deamid_N_number.Text) Then
+                    ClearOutputText()
+                    MessageBox.Show("Please only enter numbers.", "Non-numeric input")
+                    Return False
                 ElseIf CInt(txb_deamid_N_number.Text) < 1 Then
                     MessageBox.Show("Input desired number of asparagine deamidations.", "Missing Input")
                     Return False
-                ElseIf CInt(txb_deamid_N_number.Text) > txtCheckSeq.intAsnCount - CInt(txb_G0F_number.Text) - CInt(txb_G1F_number.Text) - CInt(txb_G2F_number.Text) Then
+                ElseIf CInt(txb_deamid_N_number.Text) > txtCheckSeq.intAsnCount - Val(txb_G0F_number.Text) - Val(txb_G1F_number.Text) - Val(txb_G2F_number.Text) Then
                     MessageBox.Show("The sum of the number of asparagine deamidations, G0F and G1F glycosylations cannot exceed the number of asparagines present in the sequence.", "Not enough deamidation sites")
                     Return False
                 End If
@@ -124,10 +136,14 @@ Partial Public Class TemplateMassCalc1
                     ClearOutputText()
                     MessageBox.Show("Please enter desired number of G0F glycans.", "Missing Input")
                     Return False
+                ElseIf Not IsNumeric(txb_G0F_number.Text) Then
+                    ClearOutputText()
+                    MessageBox.Show("Please only enter numbers.", "Non-numeric input")
+                    Return False
                 ElseIf CInt(txb_G0F_number.Text) < 1 Then
                     MessageBox.Show("Input desired number of G0F glycans.", "Missing Input")
                     Return False
-                ElseIf CInt(txb_G0F_number.Text) > txtCheckSeq.intAsnCount - CInt(txb_G1F_number.Text) - CInt(txb_G2F_number.Text) - CInt(txb_deamid_N_number.Text) Then
+                ElseIf CInt(txb_G0F_number.Text) > txtCheckSeq.intAsnCount - Val(txb_G1F_number.Text) - Val(txb_G2F_number.Text) - Val(txb_deamid_N_number.Text) Then
                     MessageBox.Show("The sum of the number of asparagine deamidations, G0F and G1F glycosylations cannot exceed the number of asparagines present in the sequence.", "Not enough N-glycosylation sites")
                     Return False
                 End If
@@ -141,10 +157,14 @@ Partial Public Class TemplateMassCalc1
                     ClearOutputText()
                     MessageBox.Show("Please enter desired number of G1F glycans.", "Missing Input")
                     Return False
+                ElseIf Not IsNumeric(txb_G1F_number.Text) Then
+                    ClearOutputText()
+                    MessageBox.Show("Please only enter numbers.", "Non-numeric input")
+                    Return False
                 ElseIf CInt(txb_G1F_number.Text) < 1 Then
                     MessageBox.Show("Input desired number of G1F glycans.", "Missing Input")
                     Return False
-                ElseIf CInt(txb_G1F_number.Text) > txtCheckSeq.intAsnCount - CInt(txb_G0F_number.Text) - CInt(txb_G2F_number.Text) - CInt(txb_deamid_N_number.Text) Then
+                ElseIf CInt(txb_G1F_number.Text) > txtCheckSeq.intAsnCount - Val(txb_G0F_number.Text) - Val(txb_G2F_number.Text) - Val(txb_deamid_N_number.Text) Then
                     MessageBox.Show("The sum of the number of asparagine deamidations, G0F and G1F glycosylations cannot exceed the number of asparagines present in the sequence.", "Not enough N-glycosylation sites")
                     Return False
                 End If
@@ -158,10 +178,14 @@ Partial Public Class TemplateMassCalc1
                     ClearOutputText()
                     MessageBox.Show("Please enter desired number of G2F glycans.", "Missing Input")
                     Return False
+                ElseIf Not IsNumeric(txb_G2F_number.Text) Then
+                    ClearOutputText()
+                    MessageBox.Show("Please only enter numbers.", "Non-numeric input")
+                    Return False
                 ElseIf CInt(txb_G2F_number.Text) < 1 Then
                     MessageBox.Show("Input desired number of G2F glycans.", "Missing Input")
                     Return False
-                ElseIf CInt(txb_G2F_number.Text) > txtCheckSeq.intAsnCount - CInt(txb_G0F_number.Text) - CInt(txb_G1F_number.Text) - CInt(txb_deamid_N_number.Text) Then
+                ElseIf CInt(txb_G2F_number.Text) > txtCheckSeq.intAsnCount - Val(txb_G0F_number.Text) - Val(txb_G1F_number.Text) - Val(txb_deamid_N_number.Text) Then
                     MessageBox.Show("The sum of the number of asparagine deamidations, G0F, G1F and G2F glycosylations cannot exceed the number of asparagines present in the sequence.", "Not enough N-glycosylation sites")
                     Return False
                 End If
@@ -174,6 +198,10 @@ Partial Public Class TemplateMassCalc1
                 ElseIf txb_O_link_number.Text = "" Or txb_O_link_number.Text = " " Then
                     ClearOutputText()
                     MessageBox.Show("Please enter desired number of core-1 O-linked glycans.", "Missing Input")
+                    Return False
+                ElseIf Not IsNumeric(txb_O_link_number.Text) Then
+                    ClearOutputText()
+                    MessageBox.Show("Please only enter numbers.", "Non-numeric input")
                     Return False
                 ElseIf CInt(txb_O_link_number.Text) < 1 Then
                     MessageBox.Show("Input desired number of core-1 O-linked glycans.", "Missing Input")
@@ -190,6 +218,10 @@ Partial Public Class TemplateMassCalc1
                     ClearOutputText()
                     MessageBox.Show("Please enter desired number of glycations.", "Missing Input")
                     Return False
+                ElseIf Not IsNumeric(txb_Hexose_number.Text) Then
+                    ClearOutputText()
+                    MessageBox.Show("Please only enter numbers.", "Non-numeric input")
+                    Return False
                 ElseIf CInt(txb_Hexose_number.Text) < 1 Then
                     MessageBox.Show("Input desired number of glycations.", "Missing Input")
                     Return False
@@ -201,6 +233,10 @@ Partial Public Class TemplateMassCalc1
                 If txb_HexNAc_number.Text = "" Or txb_HexNAc_number.Text = " " Then
                     ClearOutputText()
                     MessageBox.Show("Please enter desired number of missing HexNAc.", "Missing Input")
+                    Return False
+                ElseIf Not IsNumeric(txb_HexNAc_number.Text) Then
+                    ClearOutputText()
+                    MessageBox.Show("Please only enter numbers.", "Non-numeric input")
                     Return False
                 ElseIf CInt(txb_HexNAc_number.Text) < 1 Then
                     MessageBox.Show("Input desired number of missing HexNAc.", "Missing Input")
@@ -215,7 +251,7 @@ Partial Public Class TemplateMassCalc1
                     ClearOutputText()
                     MessageBox.Show("Please enter a value in at least one of the glycan residue input fields.", "Number is missing")
                     Return False
-                ElseIf Not IsNumeric(txb_Mannose_A.Text) Or Not IsNumeric(txb_Galactose_A.Text) Or Not IsNumeric(txb_Fucose_A.Text) Or Not IsNumeric(txb_Sialic_A.Text) Or Not IsNumeric(txb_Nacetyl_A.Text) Or Not IsNumeric(txb_GalN_A.Text) Or Not IsNumeric(txb_Glucose_A.Text) Then
+                ElseIf Not IsNumeric(txb_Mannose_A.Text) Or Not IsNumeric(txb_Galactose_A.Text) Or Not IsNumeric(txb_Fucose_A.Text) Or Not IsNumeric(txb_Sialic_A.Text) Or Not IsNumeric(txb_Nacetyl_A.Text) Or Not IsNumeric(txb_GalN_A.Text) Or Not IsNumeric(txb_Glucose_A.Text) Or Not IsNumeric(txb_Neu5Gc_a.Text) Then
                     ClearOutputText()
                     MessageBox.Show("Please only enter numbers in the glycan residue input fields.", "Non-numeric input")
                     Return False
@@ -227,7 +263,7 @@ Partial Public Class TemplateMassCalc1
                     ClearOutputText()
                     MessageBox.Show("Please enter a value in at least one of the glycan residue input fields.", "Number is missing")
                     Return False
-                ElseIf Not IsNumeric(txb_Mannose_B.Text) Or Not IsNumeric(txb_Galactose_B.Text) Or Not IsNumeric(txb_Fucose_B.Text) Or Not IsNumeric(txb_Sialic_B.Text) Or Not IsNumeric(txb_Nacetyl_B.Text) Or Not IsNumeric(txb_GalN_B.Text) Or Not IsNumeric(txb_Glucose_B.Text) Then
+                ElseIf Not IsNumeric(txb_Mannose_B.Text) Or Not IsNumeric(txb_Galactose_B.Text) Or Not IsNumeric(txb_Fucose_B.Text) Or Not IsNumeric(txb_Sialic_B.Text) Or Not IsNumeric(txb_Nacetyl_B.Text) Or Not IsNumeric(txb_GalN_B.Text) Or Not IsNumeric(txb_Glucose_B.Text) Or Not IsNumeric(txb_Neu5Gc_b.Text) Then
                     ClearOutputText()
                     MessageBox.Show("Please only enter numbers in the glycan residue input fields.", "Non-numeric input")
                     Return False
@@ -266,12 +302,16 @@ Partial Public Class TemplateMassCalc1
                 End If
             End If
 
-            ' Glycan C only needs its : marker. No composition fields are checked for it here.
+            ' Glycan C needs its : marker, then a number in each composition field.
             If chkBox_Glycan_C.Checked Then
                 intBseqpos = InStr(txtCheckSeq.txtSStext, ":")
                 If intBseqpos = 0 Then
                     ClearOutputText()
                     MessageBox.Show("Your sequence does not have a : residue code", "Missing residue code")
+                    Return False
+                ElseIf Not IsNumeric(txb_Mannose_C.Text) Or Not IsNumeric(txb_Galactose_C.Text) Or Not IsNumeric(txb_Fucose_C.Text) Or Not IsNumeric(txb_Sialic_C.Text) Or Not IsNumeric(txb_Nacetyl_C.Text) Or Not IsNumeric(txb_GalN_C.Text) Or Not IsNumeric(txb_Glucose_C.Text) Or Not IsNumeric(txb_Neu5Gc_C.Text) Then
+                    ClearOutputText()
+                    MessageBox.Show("Please only enter numbers in the glycan residue input fields.", "Non-numeric input")
                     Return False
                 End If
             End If

@@ -230,9 +230,12 @@ Partial Public Class TemplateMassCalc1
         If (Not rdb_biological_element.Checked) Then
             Call Enable_Running()
             Me.txbSequence.Enabled = False
+            ' Every trial reads the mass type, so it stays fixed until the run completes.
+            RdbAverageMass.Enabled = False
+            RdbMonoisotopicMass.Enabled = False
             If (BackgroundWorker1.IsBusy <> True) Then
-                ' Start the asynchronous operation.
-                BackgroundWorker1.RunWorkerAsync()
+                ' Start the asynchronous operation. The sequence is read here, on the form's thread.
+                BackgroundWorker1.RunWorkerAsync(Me.txbSequence.Text)
             End If
         Else
             System.Windows.Forms.MessageBox.Show("Unable to perform Uncertainty calculation using Organic Source Average mass option")
@@ -364,7 +367,7 @@ Partial Public Class TemplateMassCalc1
         NumberOfMolecules = 100000
         'redimension the total element arrays
         ReDim mass_array1(NumberOfMolecules - 1)
-        SanitizedSeq = SanitizeSequence(Me.txbSequence.Text, False, False)
+        SanitizedSeq = SanitizeSequence(e.Argument, False, False)
 
         ' Walks the sequence one character at a time (1-based), uppercased before the formula
         ' lookup.
@@ -398,9 +401,9 @@ Partial Public Class TemplateMassCalc1
 
         'normal peptide: N-term is H (one extra hydrogen) C-term is OH (one extra hydrogen, one extra oxygen). Will also be adjusting for extra H in Y2.
         elementCount.intHydrogen += (Semi_totaly + 1) * 3 - Semi_totalY2 * 1 '3 H extra (for total peptide only) minus extra H in Y2
-        ' Every "&" adds another 3 H and 3 O on top of the base 3. For example, one "&" and no "^"
-        ' adds 6 H and 6 O, and no "&" with one "^" adds 2 H and 3 O.
-        elementCount.intOxygen += (Semi_totaly + 1) * 3
+        ' Every "&" adds another 3 H and 1 O on top of the base 3 H and 1 O. For example, one "&"
+        ' and no "^" adds 6 H and 2 O, and no "&" with one "^" adds 2 H and 1 O.
+        elementCount.intOxygen += (Semi_totaly + 1) * 1
 
 
         'Select between average and monoisotopic values
@@ -581,6 +584,8 @@ Partial Public Class TemplateMassCalc1
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
 
+        RdbAverageMass.Enabled = True
+        RdbMonoisotopicMass.Enabled = True
         ' Only the success branch re-enables txbSequence. After a cancel or an error it stays
         ' disabled.
         If (e.Cancelled = True) Then

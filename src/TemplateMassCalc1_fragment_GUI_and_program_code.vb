@@ -232,7 +232,7 @@ Partial Public Class TemplateMassCalc1
             If idum2 < 0 Then idum2 = CLng(idum2 + IM2)
 
             ' NDIV is about 67108862, so the size of iy picks which table slot is used next.
-            j = CInt(iy / NDIV)
+            j = Int(iy / NDIV)
 
             'Here idum is shuffled, idum and idum2 are
             'combined to generate output.

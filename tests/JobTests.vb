@@ -117,18 +117,20 @@ Public Class JobTests
     <Fact>
     Public Sub UncertaintyRunsTheMonteCarloInTheBackground()
         Using w As New Window()
-            w.FindMass("PEPTIDE")
+            w.FindMass("G")
             Assert.True(w.Form.btnStdU.Enabled)
             w.Form.btnStdU.PerformClick()
             Assert.True(w.Form.running_label.Visible)
+            Assert.False(w.Form.RdbMonoisotopicMass.Enabled)
             Dim limit = Now.AddMinutes(5)
             Do While w.Form.txbUout.Text = "" And Now < limit
                 Application.DoEvents()
                 Threading.Thread.Sleep(20)
             Loop
             ' Each element's mass is drawn uniformly from its interval, one draw for all its atoms:
-            ' U = 2 sqrt(sum (n w)^2 / 12) over C34 H53 N7 O15 gives about 0.041.
-            Assert.InRange(Double.Parse(w.Form.txbUout.Text), 0.038, 0.044)
+            ' U = 2 sqrt(sum (n w)^2 / 12) over glycine's C2 H5 N O2 gives 0.00263.
+            Assert.InRange(Double.Parse(w.Form.txbUout.Text), 0.0025, 0.00276)
+            Assert.True(w.Form.RdbMonoisotopicMass.Enabled)
             Assert.Equal("Run Completed ", w.Form.running_label.Text)
             Assert.Empty(w.Titles)
         End Using

@@ -31,12 +31,32 @@ Public Class RuleTests
     Public Sub InputChecksShowTheirMessageAndLeaveTheResultsEmpty()
         Assert.Equal({"Sequence is Missing"}, Refused("", Sub(f) Return))
         Assert.Equal({"Error:  Unknown residue code.", "Sequence is Missing"}, Refused("PEP-TIDE", Sub(f) Return))
+        ' The residues after a comma are not weighed either.
+        Assert.Equal({"Error:  Unknown residue code.", "Sequence is Missing"}, Refused("GA,GK", Sub(f) Return))
         ' "No methionine or tryptophan residues are present in sequence" has no title.
         Assert.Equal({""}, Refused("PEPTIDE", Sub(f) Window.Count(f.chbMoxidized, f.txb_M_ox_number, "1")))
         Assert.Equal({"Missing residue code"}, Refused("PEPTIDE", Sub(f) f.chkBox_Glycan_A.Checked = True))
         Assert.Equal({"Not enough deamidation sites"}, Refused("NK", Sub(f) Window.Count(f.chb_Deamidation, f.txb_deamid_N_number, "2")))
         ' "[" is a residue code, single-oxidized methionine: the G typed before it stays.
         Assert.Equal(350.16239, Window.MonoisotopicMass("G[K", Sub(f) Return), 5)
+    End Sub
+
+    <Fact>
+    Public Sub CountsAndSugarBoxesThatHoldNoNumberAreRefused()
+        Assert.Equal({"Non-numeric input"}, Refused("MPEPTIDE", Sub(f) Window.Count(f.chbMoxidized, f.txb_M_ox_number, "one")))
+        ' The asparagine limit reads the other N-glycan counts before their own checks run.
+        Assert.Equal({"Missing Input"}, Refused("NNK", Sub(f)
+                                                           Window.Count(f.chb_Deamidation, f.txb_deamid_N_number, "1")
+                                                           Window.Count(f.chb_G0F, f.txb_G0F_number, "")
+                                                       End Sub))
+        Assert.Equal({"Non-numeric input"}, Refused("PEP?TIDE", Sub(f)
+                                                                   f.chkBox_Glycan_A.Checked = True
+                                                                   f.txb_Neu5Gc_a.Text = ""
+                                                               End Sub))
+        Assert.Equal({"Non-numeric input"}, Refused("PEP:TIDE", Sub(f)
+                                                                   f.chkBox_Glycan_C.Checked = True
+                                                                   f.txb_Galactose_C.Text = ""
+                                                               End Sub))
     End Sub
 
     <Fact>
