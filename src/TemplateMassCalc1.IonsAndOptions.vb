@@ -25,7 +25,7 @@ Partial Public Class TemplateMassCalc1
         Dim b12 As Double = 0       'CHON monoisotopic b-ion +1 for each runto
         Dim b22 As Double = 0       'CHON monoisotopic b-ion +2 for each runto
         Dim b32 As Double = 0       'CHON monoisotopic b-ion +3 for each runto
-        Dim mfS As MassFormula      'CHONS b ion mass formula
+        Dim mfBIon As MassFormula   'CHONS b ion mass formula
         Dim b1ETD As Double = 0     'ETD monoisotopic c-ion +1 for each runto
         Dim b2ETD As Double = 0     'ETD monoisotopic c-ion +2 for each runto
         Dim b3ETD As Double = 0     'ETD monoisotopic c-ion +3 for each runto
@@ -33,44 +33,42 @@ Partial Public Class TemplateMassCalc1
         Dim y12 As Double = 0       'CHON monoisotopic y-ion +1 for each runto
         Dim y22 As Double = 0       'CHON monoisotopic y-ion +2 for each runto
         Dim y32 As Double = 0       'CHON monoisotopic y-ion +3 for each runto
-        Dim mfEthylFull As MassFormula 'n-terminal ethyl for CHON
+        Dim mfYIon As MassFormula   'CHONS y ion mass formula
         Dim y1ETD As Double = 0     'CHON monoisotopic z+1-ion +1 for runto + H
         Dim y2ETD As Double = 0     'CHON monoisotopic z+1-ion +2 for runto + H
         Dim y3ETD As Double = 0     'CHON monoisotopic z+1-ion +3 for runto + H
         Dim yh121 As Double = 0     'CHON monoisotopic y+1-ion for noSH+1H +1
         Dim intCount As Integer     'counter for truncated sequences
-        Dim sStext As SeqCarrier
-        sStext.txtSStext = ""
-        Dim alkylnum As Double = 0 'Alkyl number for N-Termethyl
+        Dim mDiethyl As Double = 0 'N-terminal diethyl mass
 
-        Dim pminusN15 As Double 'N14 or N15 mass adjustment
-        Dim pmassdiffN15 As Double 'water mass removed from the b ion
+        Dim mNitrogen As Double 'N14 or N15 mass
+        Dim mWater As Double 'water mass removed from the b ion
 
-        pminusN15 = 0
-        pmassdiffN15 = 0
-        Dim strPyroGtest As String = ""  'the residue after the current position
-        Dim mGamine As Double = 1.00782503207           'hydrogen monoisotopic
-        Dim mAlkCys As Double = 15.99491461956          'oxygen monoisotopic
-        Dim mcloseC12 As Double = 12                    'PELSALIO value but not listed
-        Dim mcloseC13 As Double = 13.0033548378         'PELSALIO C13 monoisotopic
-        Dim mBackboneC12 As Double = 0
+        mNitrogen = 0
+        mWater = 0
+        Dim strNextResidue As String = ""  'the residue after the current position
+        Dim mHydrogen As Double = 1.00782503207         'hydrogen monoisotopic
+        Dim mOxygen As Double = 15.99491461956          'oxygen monoisotopic
+        Dim mCarbon12 As Double = 12                    'PELSALIO value but not listed
+        Dim mCarbon13 As Double = 13.0033548378         'PELSALIO C13 monoisotopic
+        Dim mAcetyl As Double = 0
         Dim peptide1 As String = ""
         Dim peptide2 As String = ""
-        Dim strOpeners As String = ""
-        Dim strSdashesMID As String = ""
-        Dim strIonPart2 As String = ""  'the residue at the current position
+        Dim strBIndexPad As String = ""
+        Dim strYIndexPad As String = ""
+        Dim strCurrentResidue As String = ""  'the residue at the current position
 
         ' Sets the nitrogen mass for the first pass from the 15N option: 14N is 14.0030740048 and
         ' 15N is 15.0001088982.
         If ckbN15.Checked = False Then
-            pminusN15 = 14.0030740048
+            mNitrogen = 14.0030740048
         Else
-            pminusN15 = 15.0001088982
+            mNitrogen = 15.0001088982
         End If
         ' H2O from the hydrogen and oxygen masses: 2 × 1.00782503207 + 15.99491461956 =
         ' 18.0105646837. It is taken off each GetMass prefix result to give the b-ion neutral
         ' mass.
-        pmassdiffN15 = mGamine * 2 + mAlkCys * 1
+        mWater = mHydrogen * 2 + mOxygen * 1
 
         ' Header padding uses GetSpaces(5, n), which is n − 2 spaces. For sequences shorter than 3
         ' residues the loop there does not run and no spaces are added.
@@ -87,141 +85,138 @@ Partial Public Class TemplateMassCalc1
             ' The residue after the current position. When intCount equals the sequence length,
             ' Left returns the whole string, so this yields the last residue itself and not an
             ' empty string.
-            strPyroGtest = Strings.Right(Strings.Left(txtIonSeq, intCount + 1), 1)
+            strNextResidue = Strings.Right(Strings.Left(txtIonSeq, intCount + 1), 1)
             ' The first residue of peptide2, which is the residue at the current position. A y
             ' fragment starting with P gets dashes in its z columns.
-            strIonPart2 = Strings.Left(Strings.Right(txtIonSeq, Len(txtIonSeq) - intCount + 1), 1)
+            strCurrentResidue = Strings.Left(Strings.Right(txtIonSeq, Len(txtIonSeq) - intCount + 1), 1)
 
-            mfS = GetMass(peptide1)
-            mfS.Mass = mfS.Mass - pmassdiffN15
+            mfBIon = GetMass(peptide1)
+            mfBIon.Mass = mfBIon.Mass - mWater
 
             If chkbxCtermAmidation.Checked Then
                 ' The amidation adjustment is O + H − N − 2H, which with the other H terms
                 ' cancelled is O − N − H. With 14N: 15.99491461956 − 14.0030740048 − 1.00782503207
-                ' = 0.98401558269. With 15N it is −0.01301931071. On the first pass pminusN15
+                ' = 0.98401558269. With 15N it is −0.01301931071. On the first pass mNitrogen
                 ' comes from the block above the loop. On later passes it still holds the value
                 ' set near the end of the previous pass.
-                mfS.Mass = mfS.Mass + (mAlkCys + mGamine - pminusN15 - mGamine - mGamine)
+                mfBIon.Mass = mfBIon.Mass + (mOxygen + mHydrogen - mNitrogen - mHydrogen - mHydrogen)
             End If
             'formula and counts for fragment without s_s
-            b12 = (mfS.Mass + conProtonMass) / 1
-            ' The added constants are whole multiples of conProtonMass, 2.014552904642 = 2 ×
-            ' 1.007276452321 and 3.021829356963 = 3 × 1.007276452321, so these lines give m/z as
-            ' (M + z × proton) / z. The y-ion and c-ion lines repeat the same constants, so a new
-            ' proton value has to be changed in all of them as well as in conProtonMass.
-            b22 = (mfS.Mass + 2.014552904642) / 2
-            b32 = (mfS.Mass + 3.021829356963) / 3
-            'New section of beta mercaptoethanol things start wilth mfEthylFull and end
-            'with alkylnum variable
+            b12 = (mfBIon.Mass + conProtonMass) / 1
+            ' These lines, like the y-ion and c-ion lines below, give m/z as (M + z × proton) / z.
+            b22 = (mfBIon.Mass + 2 * conProtonMass) / 2
+            b32 = (mfBIon.Mass + 3 * conProtonMass) / 3
+            'New section of beta mercaptoethanol things start wilth mfYIon and end
+            'with mDiethyl variable
             If chkbxNtermEthyl.Checked Then
                 If rdbC12diethyl.Checked Then
                     ' The ethyl adjustment is 4C + 8H: 4 × 12 + 8 × 1.00782503207 =
                     ' 56.06260025656. The 13C choice on the next branch gives 4 × 13.0033548378 +
                     ' 8.06260025656 = 60.07601960776. It is subtracted from every y fragment mass.
-                    alkylnum = (4 * mcloseC12) + (8 * mGamine)
+                    mDiethyl = (4 * mCarbon12) + (8 * mHydrogen)
                 Else
-                    alkylnum = (4 * mcloseC13) + (8 * mGamine)
+                    mDiethyl = (4 * mCarbon13) + (8 * mHydrogen)
                 End If
             Else
-                alkylnum = 0
+                mDiethyl = 0
             End If
 
             If Chb_Acetylation.Checked = False Then
-                mfEthylFull = GetMass(peptide2)   'to calc from center out
-                mfEthylFull.Mass = mfEthylFull.Mass - (alkylnum)
+                mfYIon = GetMass(peptide2)   'to calc from center out
+                mfYIon.Mass = mfYIon.Mass - (mDiethyl)
             Else
                 ' C2H2O = 2 × 12 + 2 × 1.00782503207 + 15.99491461956 = 42.0105646837. With
                 ' acetylation checked, it is removed from each y fragment together with any ethyl
                 ' amount.
-                mBackboneC12 = (2 * mcloseC12) + (2 * mGamine) + (1 * mAlkCys)
-                mfEthylFull = GetMass(peptide2)   'to calc from center out
-                mfEthylFull.Mass = mfEthylFull.Mass - (mBackboneC12 + alkylnum) 'C12 PELSALIO natural abundance
+                mAcetyl = (2 * mCarbon12) + (2 * mHydrogen) + (1 * mOxygen)
+                mfYIon = GetMass(peptide2)   'to calc from center out
+                mfYIon.Mass = mfYIon.Mass - (mAcetyl + mDiethyl) 'C12 PELSALIO natural abundance
             End If
 
             'formulat and profile for N end y-ion
-            y12 = (mfEthylFull.Mass + conProtonMass) / 1
-            y22 = (mfEthylFull.Mass + 2.014552904642) / 2
-            y32 = (mfEthylFull.Mass + 3.021829356963) / 3
+            y12 = (mfYIon.Mass + conProtonMass) / 1
+            y22 = (mfYIon.Mass + 2 * conProtonMass) / 2
+            y32 = (mfYIon.Mass + 3 * conProtonMass) / 3
 
             'adjust N15 amounts for K (and R if not random K) on to the peptide for
             'the calculations below
-            If (strPyroGtest = "K" Or strPyroGtest = "R") And _
+            If (strNextResidue = "K" Or strNextResidue = "R") And _
             ckbN15.Checked = False Then
                 'minus N15 amount of mass
                 If chbRandK.Checked = False Then
-                    pminusN15 = 14.0030740048
+                    mNitrogen = 14.0030740048
                 Else
-                    pminusN15 = 15.0001088982
+                    mNitrogen = 15.0001088982
                 End If
             Else
                 If ckbN15.Checked = False Then
-                    pminusN15 = 14.0030740048
+                    mNitrogen = 14.0030740048
                 Else
-                    pminusN15 = 15.0001088981
+                    mNitrogen = 15.0001088981
                 End If
             End If
 
             'formula and profiles for ETD c-ion
-            b1ETD = (mfS.Mass + pminusN15 + 3.02347509621 + conProtonMass) / 1
-            b2ETD = (mfS.Mass + pminusN15 + 3.02347509621 + 2.014552904642) / 2
-            b3ETD = (mfS.Mass + pminusN15 + 3.02347509621 + 3.021829356963) / 3
+            b1ETD = (mfBIon.Mass + mNitrogen + 3 * mHydrogen + conProtonMass) / 1
+            b2ETD = (mfBIon.Mass + mNitrogen + 3 * mHydrogen + 2 * conProtonMass) / 2
+            b3ETD = (mfBIon.Mass + mNitrogen + 3 * mHydrogen + 3 * conProtonMass) / 3
 
-            ' Resets pminusN15 to the plain 14N/15N value, so the z-ion step below starts from the
+            ' Resets mNitrogen to the plain 14N/15N value, so the z-ion step below starts from the
             ' sequence-wide label and not from the value chosen for the c-ion.
             If ckbN15.Checked = False Then
-                pminusN15 = 14.0030740048
+                mNitrogen = 14.0030740048
             Else
-                pminusN15 = 15.0001088982
+                mNitrogen = 15.0001088982
             End If
 
-            If (strIonPart2 = "K" Or strIonPart2 = "R") And _
+            If (strCurrentResidue = "K" Or strCurrentResidue = "R") And _
             ckbN15.Checked = False Then
                 'minus N15 amount of mass
                 If chbRandK.Checked = False Then
-                    pminusN15 = 14.0030740048
+                    mNitrogen = 14.0030740048
                 Else
-                    pminusN15 = 15.0001088982
+                    mNitrogen = 15.0001088982
                 End If
             End If
 
             'formula and profile for ETD z+1-ion and ETD -radical for ccd
-            y1ETD = (mfEthylFull.Mass - pminusN15 - (2 * mGamine) + 0) / 1
+            y1ETD = (mfYIon.Mass - mNitrogen - (2 * mHydrogen) + 0) / 1
             'c-minusH N15
-            yh121 = (mfEthylFull.Mass - pminusN15 - (2 * mGamine) + conProtonMass) / 1
+            yh121 = (mfYIon.Mass - mNitrogen - (2 * mHydrogen) + conProtonMass) / 1
 
             ' One leading space for single-digit positions keeps the position column aligned with
             ' two-digit positions. Positions of 100 or more are not padded.
             If intCount < 10 Then
-                strOpeners = " "
+                strBIndexPad = " "
             Else
-                strOpeners = ""
+                strBIndexPad = ""
             End If
 
             ' The y index printed is Len − intCount + 1. It is single-digit exactly when Len −
             ' intCount < 9, so that is the case that gets a padding space.
             If Len(txtIonSeq) - intCount < 9 Then
-                strSdashesMID = " "
+                strYIndexPad = " "
             Else
-                strSdashesMID = ""
+                strYIndexPad = ""
             End If
 
             ' Row 1 has no b or c ions, and its y columns are dashed. Only the full length is
             ' printed as the y index.
             If intCount = 1 Then
-                GetIons = GetIons & strOpeners & intCount & vbTab & "  -----  " & vbTab & "  -----  " & vbTab & "  -----  " & vbTab & _
-                      "  -----  " & vbTab & GetSpaces(Len(sStext.txtSStext)) & vbTab & strSdashesMID & Len(txtIonSeq) & _
+                GetIons = GetIons & strBIndexPad & intCount & vbTab & "  -----  " & vbTab & "  -----  " & vbTab & "  -----  " & vbTab & _
+                      "  -----  " & vbTab & GetSpaces(0) & vbTab & strYIndexPad & Len(txtIonSeq) & _
                       vbTab & "  -----  " & vbTab & "  -----  " & vbTab & "  -----  " & vbTab & "  -----  " & vbTab & "  -----  " & vbCrLf
                 'if the largest fragment AND a pro then don't list y-z ions!
             ElseIf intCount = Len(txtIonSeq) Then
-                GetIons = GetIons & strOpeners & intCount & vbTab & "  -----  " & vbTab & "  -----  " & vbTab & "  -----  " & vbTab & _
+                GetIons = GetIons & strBIndexPad & intCount & vbTab & "  -----  " & vbTab & "  -----  " & vbTab & "  -----  " & vbTab & _
                   "  -----  "
-                If strIonPart2 <> "P" Then
-                    GetIons = GetIons & vbTab & peptide1 & GetSpaces(intCount, Len(txtIonSeq)) & vbTab & strSdashesMID & _
+                If strCurrentResidue <> "P" Then
+                    GetIons = GetIons & vbTab & peptide1 & GetSpaces(intCount, Len(txtIonSeq)) & vbTab & strYIndexPad & _
                         Len(txtIonSeq) - intCount + 1 & vbTab & _
                         GetNumber(y12) & vbTab & GetNumber(y22) & vbTab & GetNumber(y32) & _
                         vbTab & GetNumber(y1ETD) & vbTab & GetNumber(yh121) & vbTab & peptide2 & vbCrLf
                 Else
-                    GetIons = GetIons & vbTab & peptide1 & GetSpaces(intCount, Len(txtIonSeq)) & vbTab & strSdashesMID & _
+                    GetIons = GetIons & vbTab & peptide1 & GetSpaces(intCount, Len(txtIonSeq)) & vbTab & strYIndexPad & _
                         Len(txtIonSeq) - intCount + 1 & vbTab & _
                         GetNumber(y12) & vbTab & GetNumber(y22) & vbTab & GetNumber(y32) & vbTab & _
                         "  -----  " & vbTab & "  -----  " & vbTab & peptide2 & vbCrLf
@@ -229,20 +224,20 @@ Partial Public Class TemplateMassCalc1
             Else
                 ' When the next residue is P, the b(1+) to b(3+) values are still printed. Only
                 ' the c(1+) column is replaced by dashes.
-                If strPyroGtest <> "P" Then ' dont list b ions that end with a pro!
-                    GetIons = GetIons & strOpeners & intCount & vbTab & GetNumber(b12) & vbTab & _
+                If strNextResidue <> "P" Then ' dont list b ions that end with a pro!
+                    GetIons = GetIons & strBIndexPad & intCount & vbTab & GetNumber(b12) & vbTab & _
                         GetNumber(b22) & vbTab & GetNumber(b32) & vbTab & GetNumber(b1ETD)
                 Else
-                    GetIons = GetIons & strOpeners & intCount & vbTab & GetNumber(b12) & vbTab & _
+                    GetIons = GetIons & strBIndexPad & intCount & vbTab & GetNumber(b12) & vbTab & _
                         GetNumber(b22) & vbTab & GetNumber(b32) & vbTab & "  -----  "
                 End If
-                If strIonPart2 <> "P" Then
-                    GetIons = GetIons & vbTab & peptide1 & GetSpaces(intCount, Len(txtIonSeq)) & vbTab & strSdashesMID & _
+                If strCurrentResidue <> "P" Then
+                    GetIons = GetIons & vbTab & peptide1 & GetSpaces(intCount, Len(txtIonSeq)) & vbTab & strYIndexPad & _
                         Len(txtIonSeq) - intCount + 1 & vbTab & _
                         GetNumber(y12) & vbTab & GetNumber(y22) & vbTab & GetNumber(y32) & _
                         vbTab & GetNumber(y1ETD) & vbTab & GetNumber(yh121) & vbTab & peptide2 & vbCrLf
                 Else
-                    GetIons = GetIons & vbTab & peptide1 & GetSpaces(intCount, Len(txtIonSeq)) & vbTab & strSdashesMID & _
+                    GetIons = GetIons & vbTab & peptide1 & GetSpaces(intCount, Len(txtIonSeq)) & vbTab & strYIndexPad & _
                         Len(txtIonSeq) - intCount + 1 & vbTab & _
                         GetNumber(y12) & vbTab & GetNumber(y22) & vbTab & GetNumber(y32) & vbTab & _
                         "  -----  " & vbTab & "  -----  " & vbTab & peptide2 & vbCrLf
@@ -250,7 +245,6 @@ Partial Public Class TemplateMassCalc1
             End If
 
         Next intCount
-        GetIons = GetIons
     End Function
 
     ''' <summary>
@@ -273,8 +267,8 @@ Partial Public Class TemplateMassCalc1
     End Sub
 #Region "Calculate display of ion output"
     ''' <summary>
-    ''' Returns intSeqLength + 3 spaces. GetIons passes the length of an empty string, so that
-    ''' header cell is 3 spaces wide.
+    ''' Returns intSeqLength + 3 spaces. GetIons passes 0 for row 1, so that cell is 3 spaces
+    ''' wide.
     ''' </summary>
     Private Function GetSpaces(ByVal intSeqLength As Integer) As String
         'This function returns a string of spaces equal
@@ -284,7 +278,6 @@ Partial Public Class TemplateMassCalc1
         For intCount = 1 To intSeqLength + 3
             GetSpaces = GetSpaces & " "
         Next intCount
-        GetSpaces = GetSpaces
     End Function
 
     ''' <summary>
@@ -300,7 +293,6 @@ Partial Public Class TemplateMassCalc1
         For intCounter = 1 To intSeqLength - intCount + 3
             GetSpaces = GetSpaces & " "
         Next intCounter
-        GetSpaces = GetSpaces
     End Function
 
     ''' <summary>
@@ -314,7 +306,7 @@ Partial Public Class TemplateMassCalc1
         'answer from VB, therefore, this function resets the output string
         'to a fixed length.
         Dim intCount As Integer = 0
-        Dim dblTempchar As String = ""
+        Dim strDigits As String = ""
         Dim strTempNum As String = ""
         Dim strFinal As String = ""
         Dim strPlaceHolder As String = ""
@@ -330,13 +322,12 @@ Partial Public Class TemplateMassCalc1
         ' FormatNumber adds group separators, such as "1,234.56789". The loop below keeps only
         ' digits and ".", so the separator is removed and the width stays fixed up to 9999.99999.
         strTempNum = FormatNumber(dblMass, 5)
-        dblTempchar = strPlaceHolder
+        strDigits = strPlaceHolder
         For intCount = 1 To Len(strTempNum)
             strFinal = Strings.Right(Strings.Left(strTempNum, intCount), 1)
-            If IsNumeric(strFinal) Or strFinal = "." Then dblTempchar = dblTempchar & strFinal
+            If IsNumeric(strFinal) Or strFinal = "." Then strDigits = strDigits & strFinal
         Next intCount
-        GetNumber = dblTempchar
-        GetNumber = GetNumber
+        GetNumber = strDigits
     End Function
 
 #End Region

@@ -102,13 +102,12 @@ Partial Public Class TemplateMassCalc1
 
         ' Dividing by 1 keeps the singly charged line in the same form as the higher charges.
         txbmz1.Text = FormatNumber(GetNumber((Mass.Mass + conProtonMass) / 1), decimalplace)
-        ' Each added constant is the charge times 1.007276452321 (2 × 1.007276452321 =
-        ' 2.014552904642), so every field shows (M + z × proton mass) / z for z = 2 to 6.
-        txbmz2.Text = FormatNumber(GetNumber((Mass.Mass + 2.014552904642) / 2), decimalplace)
-        txbmz3.Text = FormatNumber(GetNumber((Mass.Mass + 3.021829356963) / 3), decimalplace)
-        txbmz4.Text = FormatNumber(GetNumber((Mass.Mass + 4.029105809284) / 4), decimalplace)
-        txbmz5.Text = FormatNumber(GetNumber((Mass.Mass + 5.0363822616050005) / 5), decimalplace)
-        txbmz6.Text = FormatNumber(GetNumber((Mass.Mass + 6.043658713926) / 6), decimalplace)
+        ' Every field shows (M + z × proton mass) / z for z = 2 to 6.
+        txbmz2.Text = FormatNumber(GetNumber((Mass.Mass + 2 * conProtonMass) / 2), decimalplace)
+        txbmz3.Text = FormatNumber(GetNumber((Mass.Mass + 3 * conProtonMass) / 3), decimalplace)
+        txbmz4.Text = FormatNumber(GetNumber((Mass.Mass + 4 * conProtonMass) / 4), decimalplace)
+        txbmz5.Text = FormatNumber(GetNumber((Mass.Mass + 5 * conProtonMass) / 5), decimalplace)
+        txbmz6.Text = FormatNumber(GetNumber((Mass.Mass + 6 * conProtonMass) / 6), decimalplace)
 
         ' Determine the fragment ions in output
         If RdbMonoisotopicMass.Checked = True Then
