@@ -7,7 +7,7 @@ Partial Public Class TemplateMassCalc1
 
     Private d As Long
 
-#Region " #1"
+#Region "Get Mass"
     'The function that calculates the mass of a particular sequence
     'Instead of having a giant case statement, the calculation
     'is done by looking up the number of atoms of [C,H,N,O,S]
@@ -26,33 +26,32 @@ Partial Public Class TemplateMassCalc1
         Dim AddMasstotal As Double
         Dim CrosslinkNumber As Integer
         Dim N_mono_mass As Double = 0
-        Dim B_SiteCount As NumberOfElements
+        Dim ResidueElements As NumberOfElements
         Dim O_mono_mass As Double = 0
-        Dim R_avg_mass As Double
-        Dim ChargeNumber As Integer
+        Dim P_avg_mass As Double
+        Dim PyroNumber As Integer
         Dim Se_avg_mass, Se78_mono_mass, Se80_mono_mass As Double
         Dim S_mono_mass As Double = 0
         Dim FormulaRKcarbon_mass, FormulaRKnitrogen_mass As Double
         Se_avg_mass = 0
         Se78_mono_mass = 77.91730928
         Se80_mono_mass = 79.9165218
-        R_avg_mass = 0
+        P_avg_mass = 0
         'Masses of the heavy carbon and nitrogen used for labelled residues
         FormulaRKcarbon_mass = 13.00335483507
         FormulaRKnitrogen_mass = 15.00010889888
-        Dim NumberAtom As Integer
+        Dim ResidueNumber As Integer
         Dim strCurrentResidue As String = ""
         AddMasstotal = 0
-        NumberAtom = 0
+        ResidueNumber = 0
         AddMass = 0
         CrosslinkNumber = 0
-        Dim Bandidentifier As Char = Nothing
-        ChargeNumber = 0
+        PyroNumber = 0
         'Get components of formula
 
-        For NumberAtom = 0 To Len(txtSeq) - 1
+        For ResidueNumber = 0 To Len(txtSeq) - 1
             ' UCase lets lowercase sequences give the same result as uppercase.
-            strCurrentResidue = UCase(txtSeq.Chars(NumberAtom))
+            strCurrentResidue = UCase(txtSeq.Chars(ResidueNumber))
             If strCurrentResidue = "B" Then
                 'The "as yet user defined amino acid" for B is excluded from the FormulaGen
                 '   AND it cannot be converted into a generic Formula where O and C and H are summed for all non-user defined residues.
@@ -64,33 +63,33 @@ Partial Public Class TemplateMassCalc1
                 ' once per "B". The typed extra mass is also added once per "B": two B sites with
                 ' 10.5 add 21.0. CDbl throws if the mass box is empty or not numeric.
                 strCurrentResidue = UCase(txbUserResidue.Text)
-                'Set B_SiteCount using UDT NumberOfElements for this non-standard residue/group
+                'Set ResidueElements using UDT NumberOfElements for this non-standard residue/group
                 'Now add this returned Formula... Do each element Carbon, Hydrogen, Nitrogen...Oxygen
                 'So the UDT "MassFormula" which contains the Formula for the non-standard "B" residue
             End If
             ' Every character goes through GetFormula, including "&" and "^", before they are
             ' counted below.
-            B_SiteCount = GetFormula(strCurrentResidue)
+            ResidueElements = GetFormula(strCurrentResidue)
 
-                aaMass.intCarbon = aaMass.intCarbon + B_SiteCount.intCarbon
-                aaMass.intHydrogen = aaMass.intHydrogen + B_SiteCount.intHydrogen
-                aaMass.intNitrogen = aaMass.intNitrogen + B_SiteCount.intNitrogen
-                aaMass.intOxygen = aaMass.intOxygen + B_SiteCount.intOxygen
-                aaMass.intSulfur = aaMass.intSulfur + B_SiteCount.intSulfur
-                aaMass.intSelenium = aaMass.intSelenium + B_SiteCount.intSelenium
-                aaMass.intSelenium78 = aaMass.intSelenium78 + B_SiteCount.intSelenium78
-                aaMass.intSelenium80 = aaMass.intSelenium80 + B_SiteCount.intSelenium80
+                aaMass.intCarbon = aaMass.intCarbon + ResidueElements.intCarbon
+                aaMass.intHydrogen = aaMass.intHydrogen + ResidueElements.intHydrogen
+                aaMass.intNitrogen = aaMass.intNitrogen + ResidueElements.intNitrogen
+                aaMass.intOxygen = aaMass.intOxygen + ResidueElements.intOxygen
+                aaMass.intSulfur = aaMass.intSulfur + ResidueElements.intSulfur
+                aaMass.intSelenium = aaMass.intSelenium + ResidueElements.intSelenium
+                aaMass.intSelenium78 = aaMass.intSelenium78 + ResidueElements.intSelenium78
+                aaMass.intSelenium80 = aaMass.intSelenium80 + ResidueElements.intSelenium80
 
-                aaMass.intRKcarbon = aaMass.intRKcarbon + B_SiteCount.intRKcarbon
-                aaMass.intRKnitrogen = aaMass.intRKnitrogen + B_SiteCount.intRKnitrogen
-                aaMass.intPhosphorus = aaMass.intPhosphorus + B_SiteCount.intPhosphorus
+                aaMass.intRKcarbon = aaMass.intRKcarbon + ResidueElements.intRKcarbon
+                aaMass.intRKnitrogen = aaMass.intRKnitrogen + ResidueElements.intRKnitrogen
+                aaMass.intPhosphorus = aaMass.intPhosphorus + ResidueElements.intPhosphorus
             If strCurrentResidue = "&" Then
                 '"& designates a crosslink (e.g. "Ub_2& ga" = digly crosslink Ubiq)
                 CrosslinkNumber += 1
             End If
             If strCurrentResidue = "^" Then
-                '"^ designates a charge state (defaults to "1")
-                ChargeNumber += 1
+                '"^" designates pyroglutamate; one hydrogen is taken off for each
+                PyroNumber += 1
             End If
 
         Next
@@ -98,7 +97,7 @@ Partial Public Class TemplateMassCalc1
         ' added (CrosslinkNumber + 1) times. Each "^" then removes one hydrogen. For example, one
         ' "&" and two "^" give 2*2 - 2 = 2 extra H and 2 extra O. An empty sequence still gets a
         ' single H2O.
-        aaMass.intHydrogen = aaMass.intHydrogen + ((CrosslinkNumber + 1) * 2 - ChargeNumber * 1)
+        aaMass.intHydrogen = aaMass.intHydrogen + ((CrosslinkNumber + 1) * 2 - PyroNumber * 1)
         aaMass.intOxygen = aaMass.intOxygen + ((CrosslinkNumber + 1) * 1)
 
         If RdbAverageMass.Checked Then
@@ -108,7 +107,7 @@ Partial Public Class TemplateMassCalc1
                 O_mono_mass = 15.9994
                 S_mono_mass = 32.0675
                 Se_avg_mass = 78.971
-                R_avg_mass = 30.973761998
+                P_avg_mass = 30.973761998
             End If
             If rdb_biological_element.Checked Then
                 C_mono_mass = 12.01079
@@ -121,7 +120,7 @@ Partial Public Class TemplateMassCalc1
                 ' mode.
                 Se78_mono_mass = Se_avg_mass
                 Se80_mono_mass = Se_avg_mass
-                R_avg_mass = 30.973761998
+                P_avg_mass = 30.973761998
             End If
 
             ' In average mode the nitrogen mass is set only when one of the element radio buttons
@@ -149,7 +148,7 @@ Partial Public Class TemplateMassCalc1
             S_mono_mass = 31.9720711744
             ' In monoisotopic mode, unlabelled selenium is weighed as Se-80.
             Se_avg_mass = Se80_mono_mass
-            R_avg_mass = 30.97376199842
+            P_avg_mass = 30.97376199842
 
             If Not ckbN15.Checked Then
                 N_mono_mass = 14.00307400443
@@ -264,10 +263,10 @@ Partial Public Class TemplateMassCalc1
                 Se80_mono_mass * aaMass.intSelenium80 +
                 FormulaRKcarbon_mass * aaMass.intRKcarbon +
                 FormulaRKnitrogen_mass * aaMass.intRKnitrogen +
-                R_avg_mass * aaMass.intPhosphorus +
+                P_avg_mass * aaMass.intPhosphorus +
                 AddMasstotal + AddMass
         CrosslinkNumber = 0
-        ChargeNumber = 0
+        PyroNumber = 0
         Return aaMass
 
     End Function
