@@ -4,16 +4,12 @@ Partial Public Class TemplateMassCalc1
     Inherits System.Windows.Forms.Form
 
     Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFormula.Click
-        Dim Hcount As Integer = 0
-        Dim HNAc_Residues() As String
-        Dim sequenceFormulaP1() As Integer
-        Dim HNAcArray() As String
-        Dim MassArray1() As Double
+        Dim ResidueIndex As Integer = 0
+        Dim ResidueArray() As String
         Dim SeqArray() As String
-        Dim Fucose_Counter As Integer = 0
-        Dim temp_mass As Double = 0
-        'Define Counters for Residues 
-        Dim ResidueCount As Integer = 0
+        Dim Ampersand_Counter As Integer = 0
+        'Index of the chain being filled
+        Dim ChainIndex As Integer = 0
 
         ' Clear the output text box
         ClearOutputText()
@@ -25,7 +21,7 @@ Partial Public Class TemplateMassCalc1
 
         Dim SanitizedSequence As SeqCarrier
         Dim i As Integer
-        Dim Hcount2 As Integer
+        Dim ResidueIndex2 As Integer
 
         'average mass alert
         If (RdbAverageMass.Checked) Then
@@ -44,81 +40,77 @@ Partial Public Class TemplateMassCalc1
 
         ' Sized one past the trimmed length. Each slot n holds the single character at position
         ' n+1, taken by cutting the left n+1 characters and keeping the last one.
-        ReDim HNAc_Residues(Len(Trim(SanitizedSequence.txtSStext))) 'make array to hold Residues.
-        'Take out all HNAc residues
-        For Hcount = 0 To Len(Trim(SanitizedSequence.txtSStext)) - 1
-            HNAc_Residues(Hcount) = Strings.Right(Strings.Left(Trim(SanitizedSequence.txtSStext), Hcount + 1), 1)
+        ReDim ResidueArray(Len(Trim(SanitizedSequence.txtSStext))) 'make array to hold Residues.
+        'Take out all residues
+        For ResidueIndex = 0 To Len(Trim(SanitizedSequence.txtSStext)) - 1
+            ResidueArray(ResidueIndex) = Strings.Right(Strings.Left(Trim(SanitizedSequence.txtSStext), ResidueIndex + 1), 1)
             ' "&" splits the sequence into segments, so the number of segments is always this
             ' count plus one.
-            If HNAc_Residues(Hcount) = "&" Then 'Looks for the amino acid stand in for HNAc
-                Fucose_Counter = Fucose_Counter + 1
+            If ResidueArray(ResidueIndex) = "&" Then 'Looks for the chain separator
+                Ampersand_Counter = Ampersand_Counter + 1
             End If
-        Next Hcount
+        Next ResidueIndex
 
-        ' Segments run from index 0 to Fucose_Counter. The extra slot at Fucose_Counter+1 is never
-        ' written by the split loop.
-        ReDim sequenceFormulaP1(Fucose_Counter + 1)
-        ReDim MassArray1(Fucose_Counter + 1) ' Redim the array for individual residue masses
-        ReDim SeqArray(Fucose_Counter + 1) 'array that will contain a match if the residue is recognized
-        ReDim HNAcArray(Fucose_Counter + 1)
+        ' Segments run from index 0 to Ampersand_Counter. The extra slot at Ampersand_Counter+1 is
+        ' never written by the split loop.
+        ReDim SeqArray(Ampersand_Counter + 1) 'array that will contain the chains
         ' Characters are appended to the current segment and each "&" moves on to the next one;
         ' the "&" itself is dropped. For example, "AB&CD" gives SeqArray(0)="AB" and
         ' SeqArray(1)="CD". A leading, trailing or doubled "&" leaves a segment that was never
         ' assigned (Nothing), and the loop below still passes it to GetMass.
-        For Hcount2 = 0 To Len(Trim(SanitizedSequence.txtSStext)) - 1
-            If HNAc_Residues(Hcount2) <> "&" Then
-                SeqArray(ResidueCount) = SeqArray(ResidueCount) & HNAc_Residues(Hcount2)
+        For ResidueIndex2 = 0 To Len(Trim(SanitizedSequence.txtSStext)) - 1
+            If ResidueArray(ResidueIndex2) <> "&" Then
+                SeqArray(ChainIndex) = SeqArray(ChainIndex) & ResidueArray(ResidueIndex2)
             Else
-                sequenceFormulaP1(ResidueCount) = ResidueCount
-                ResidueCount = ResidueCount + 1
+                ChainIndex = ChainIndex + 1
             End If
-        Next Hcount2
+        Next ResidueIndex2
 
 
         'Amino acid Formula Counter.
-        For i = 0 To Fucose_Counter
+        For i = 0 To Ampersand_Counter
             'resolve actual formula for every residue in sequence 
-            Dim NumbOfMol As MassFormula
+            Dim ChainFormula As MassFormula
             ' Every segment is resolved on its own, so each one gets its own output line.
-            NumbOfMol = GetMass(SeqArray(i))
+            ChainFormula = GetMass(SeqArray(i))
 
 
             'Adds the Se-78 and Se-80 counts into the selenium total
-            NumbOfMol.intSelenium = NumbOfMol.intSelenium + (NumbOfMol.intSelenium78 + NumbOfMol.intSelenium80)
+            ChainFormula.intSelenium = ChainFormula.intSelenium + (ChainFormula.intSelenium78 + ChainFormula.intSelenium80)
 
 
             'append the formula line for the elements present
-            If NumbOfMol.intSulfur > 0 And NumbOfMol.intSelenium > 0 And NumbOfMol.intPhosphorus > 0 Then
+            If ChainFormula.intSulfur > 0 And ChainFormula.intSelenium > 0 And ChainFormula.intPhosphorus > 0 Then
                 With Me.txbIons
-                    .Text = Me.txbIons.Text + "C" + CStr(NumbOfMol.intCarbon) + "H" + CStr(NumbOfMol.intHydrogen) + "N" + CStr(NumbOfMol.intNitrogen) + "O" + CStr(NumbOfMol.intOxygen) + "P" + CStr(NumbOfMol.intPhosphorus) + "S" + CStr(NumbOfMol.intSulfur) + "Se" + CStr(NumbOfMol.intSelenium) + ControlChars.Tab + FormatNumber(NumbOfMol.Mass, 5) + ControlChars.Tab + SeqArray(i) + ControlChars.NewLine
+                    .Text = Me.txbIons.Text + "C" + CStr(ChainFormula.intCarbon) + "H" + CStr(ChainFormula.intHydrogen) + "N" + CStr(ChainFormula.intNitrogen) + "O" + CStr(ChainFormula.intOxygen) + "P" + CStr(ChainFormula.intPhosphorus) + "S" + CStr(ChainFormula.intSulfur) + "Se" + CStr(ChainFormula.intSelenium) + ControlChars.Tab + FormatNumber(ChainFormula.Mass, 5) + ControlChars.Tab + SeqArray(i) + ControlChars.NewLine
                 End With
-            ElseIf NumbOfMol.intSulfur > 0 And NumbOfMol.intSelenium > 0 Then
+            ElseIf ChainFormula.intSulfur > 0 And ChainFormula.intSelenium > 0 Then
                 With Me.txbIons
-                    .Text = Me.txbIons.Text + "C" + CStr(NumbOfMol.intCarbon) + "H" + CStr(NumbOfMol.intHydrogen) + "N" + CStr(NumbOfMol.intNitrogen) + "O" + CStr(NumbOfMol.intOxygen) + "S" + CStr(NumbOfMol.intSulfur) + "Se" + CStr(NumbOfMol.intSelenium) + ControlChars.Tab + FormatNumber(NumbOfMol.Mass, 5) + ControlChars.Tab + SeqArray(i) + ControlChars.NewLine
+                    .Text = Me.txbIons.Text + "C" + CStr(ChainFormula.intCarbon) + "H" + CStr(ChainFormula.intHydrogen) + "N" + CStr(ChainFormula.intNitrogen) + "O" + CStr(ChainFormula.intOxygen) + "S" + CStr(ChainFormula.intSulfur) + "Se" + CStr(ChainFormula.intSelenium) + ControlChars.Tab + FormatNumber(ChainFormula.Mass, 5) + ControlChars.Tab + SeqArray(i) + ControlChars.NewLine
                 End With
-            ElseIf NumbOfMol.intSulfur > 0 And NumbOfMol.intPhosphorus > 0 Then
+            ElseIf ChainFormula.intSulfur > 0 And ChainFormula.intPhosphorus > 0 Then
                 With Me.txbIons
-                    .Text = Me.txbIons.Text + "C" + CStr(NumbOfMol.intCarbon) + "H" + CStr(NumbOfMol.intHydrogen) + "N" + CStr(NumbOfMol.intNitrogen) + "O" + CStr(NumbOfMol.intOxygen) + "P" + CStr(NumbOfMol.intPhosphorus) + "S" + CStr(NumbOfMol.intSulfur) + ControlChars.Tab + FormatNumber(NumbOfMol.Mass, 5) + ControlChars.Tab + SeqArray(i) + ControlChars.NewLine
+                    .Text = Me.txbIons.Text + "C" + CStr(ChainFormula.intCarbon) + "H" + CStr(ChainFormula.intHydrogen) + "N" + CStr(ChainFormula.intNitrogen) + "O" + CStr(ChainFormula.intOxygen) + "P" + CStr(ChainFormula.intPhosphorus) + "S" + CStr(ChainFormula.intSulfur) + ControlChars.Tab + FormatNumber(ChainFormula.Mass, 5) + ControlChars.Tab + SeqArray(i) + ControlChars.NewLine
                 End With
-            ElseIf NumbOfMol.intSulfur > 0 Then
+            ElseIf ChainFormula.intSulfur > 0 Then
                 With Me.txbIons
-                    .Text = Me.txbIons.Text + "C" + CStr(NumbOfMol.intCarbon) + "H" + CStr(NumbOfMol.intHydrogen) + "N" + CStr(NumbOfMol.intNitrogen) + "O" + CStr(NumbOfMol.intOxygen) + "S" + CStr(NumbOfMol.intSulfur) + "      " + ControlChars.Tab + FormatNumber(NumbOfMol.Mass, 5) + ControlChars.Tab + SeqArray(i) + ControlChars.NewLine
+                    .Text = Me.txbIons.Text + "C" + CStr(ChainFormula.intCarbon) + "H" + CStr(ChainFormula.intHydrogen) + "N" + CStr(ChainFormula.intNitrogen) + "O" + CStr(ChainFormula.intOxygen) + "S" + CStr(ChainFormula.intSulfur) + "      " + ControlChars.Tab + FormatNumber(ChainFormula.Mass, 5) + ControlChars.Tab + SeqArray(i) + ControlChars.NewLine
                 End With
-            ElseIf NumbOfMol.intSelenium > 0 And NumbOfMol.intPhosphorus > 0 Then
+            ElseIf ChainFormula.intSelenium > 0 And ChainFormula.intPhosphorus > 0 Then
                 With Me.txbIons
-                    .Text = Me.txbIons.Text + "C" + CStr(NumbOfMol.intCarbon) + "H" + CStr(NumbOfMol.intHydrogen) + "N" + CStr(NumbOfMol.intNitrogen) + "O" + CStr(NumbOfMol.intOxygen) + "P" + CStr(NumbOfMol.intPhosphorus) + "Se" + CStr(NumbOfMol.intSelenium) + ControlChars.Tab + FormatNumber(NumbOfMol.Mass, 5) + ControlChars.Tab + SeqArray(i) + ControlChars.NewLine
+                    .Text = Me.txbIons.Text + "C" + CStr(ChainFormula.intCarbon) + "H" + CStr(ChainFormula.intHydrogen) + "N" + CStr(ChainFormula.intNitrogen) + "O" + CStr(ChainFormula.intOxygen) + "P" + CStr(ChainFormula.intPhosphorus) + "Se" + CStr(ChainFormula.intSelenium) + ControlChars.Tab + FormatNumber(ChainFormula.Mass, 5) + ControlChars.Tab + SeqArray(i) + ControlChars.NewLine
                 End With
-            ElseIf NumbOfMol.intSelenium > 0 Then
+            ElseIf ChainFormula.intSelenium > 0 Then
                 With Me.txbIons
-                    .Text = Me.txbIons.Text + "C" + CStr(NumbOfMol.intCarbon) + "H" + CStr(NumbOfMol.intHydrogen) + "N" + CStr(NumbOfMol.intNitrogen) + "O" + CStr(NumbOfMol.intOxygen) + "Se" + CStr(NumbOfMol.intSelenium) + "      " + ControlChars.Tab + FormatNumber(NumbOfMol.Mass, 5) + ControlChars.Tab + SeqArray(i) + ControlChars.NewLine
+                    .Text = Me.txbIons.Text + "C" + CStr(ChainFormula.intCarbon) + "H" + CStr(ChainFormula.intHydrogen) + "N" + CStr(ChainFormula.intNitrogen) + "O" + CStr(ChainFormula.intOxygen) + "Se" + CStr(ChainFormula.intSelenium) + "      " + ControlChars.Tab + FormatNumber(ChainFormula.Mass, 5) + ControlChars.Tab + SeqArray(i) + ControlChars.NewLine
                 End With
-            ElseIf NumbOfMol.intPhosphorus > 0 Then
+            ElseIf ChainFormula.intPhosphorus > 0 Then
                 With Me.txbIons
-                    .Text = Me.txbIons.Text + "C" + CStr(NumbOfMol.intCarbon) + "H" + CStr(NumbOfMol.intHydrogen) + "N" + CStr(NumbOfMol.intNitrogen) + "O" + CStr(NumbOfMol.intOxygen) + "P" + CStr(NumbOfMol.intPhosphorus) + "     " + ControlChars.Tab + FormatNumber(NumbOfMol.Mass, 5) + ControlChars.Tab + SeqArray(i) + "     " + ControlChars.NewLine
+                    .Text = Me.txbIons.Text + "C" + CStr(ChainFormula.intCarbon) + "H" + CStr(ChainFormula.intHydrogen) + "N" + CStr(ChainFormula.intNitrogen) + "O" + CStr(ChainFormula.intOxygen) + "P" + CStr(ChainFormula.intPhosphorus) + "     " + ControlChars.Tab + FormatNumber(ChainFormula.Mass, 5) + ControlChars.Tab + SeqArray(i) + "     " + ControlChars.NewLine
                 End With
             Else
                 With Me.txbIons
-                    .Text = Me.txbIons.Text + "C" + CStr(NumbOfMol.intCarbon) + "H" + CStr(NumbOfMol.intHydrogen) + "N" + CStr(NumbOfMol.intNitrogen) + "O" + CStr(NumbOfMol.intOxygen) + "       " + ControlChars.Tab + FormatNumber(NumbOfMol.Mass, 5) + ControlChars.Tab + SeqArray(i) + ControlChars.NewLine
+                    .Text = Me.txbIons.Text + "C" + CStr(ChainFormula.intCarbon) + "H" + CStr(ChainFormula.intHydrogen) + "N" + CStr(ChainFormula.intNitrogen) + "O" + CStr(ChainFormula.intOxygen) + "       " + ControlChars.Tab + FormatNumber(ChainFormula.Mass, 5) + ControlChars.Tab + SeqArray(i) + ControlChars.NewLine
                 End With
             End If
 
@@ -254,21 +246,11 @@ Partial Public Class TemplateMassCalc1
         Dim SanitizedSeq As SeqCarrier
         Dim n As Integer
         Dim iterator As Integer
-        Dim Semi_totaly As Integer
-        Dim Semi_totalY2 As Integer
-        Dim tempstring As String = ""
+        Dim CrosslinkNumber As Integer
+        Dim PyroNumber As Integer
+        Dim strResidue As String = ""
         Dim NumberOfMolecules As Integer = 0
-        Dim i As Double = 0
         Dim mass_array1(10) As Double
-        Dim j As Double = 0
-        Dim Total_element_cnt As Integer = 0
-        Dim Se_ele As Double = 0
-        Dim crbn_str As String
-        Dim hydro_str As String
-        Dim oxygen_str As String
-        Dim nitro_str As String
-        Dim sulfur_str As String
-        Dim sele_str As String
         Dim H_mono As Double
         Dim C_mono As Double
         Dim O_mono As Double
@@ -283,21 +265,20 @@ Partial Public Class TemplateMassCalc1
         Dim O_sd As Double
         Dim N_sd As Double
         Dim s_sd As Double
-        Dim Se_ave_ele As Double
+        Dim Se_avg_sd As Double
         Dim p_sd As Double
         Dim Se_sd As Double
         Dim Se_sd_78 As Double
         Dim H_min As Double
-        Dim H_avg As Double
+        Dim H_max As Double
         Dim C_min As Double
-        Dim C_avg As Double
+        Dim C_max As Double
         Dim O_min As Double
-        Dim O_avg As Double
+        Dim O_max As Double
         Dim N_min As Double
-        Dim N_avg As Double
+        Dim N_max As Double
         Dim S_min As Double
-        Dim S_avg As Double
-        Dim S_auto_sd As Double
+        Dim S_max As Double
         Dim H_pick As Double
         Dim C_pick As Double
         Dim N_pick As Double
@@ -307,13 +288,6 @@ Partial Public Class TemplateMassCalc1
         Dim P_pick As Double
         Dim Se80_pick As Double
         Dim Se78_pick As Double
-
-        crbn_str = "C"
-        hydro_str = "H"
-        oxygen_str = "O"
-        nitro_str = "N"
-        sulfur_str = "S"
-        sele_str = "Se"
 
         H_mono = 0
         C_mono = 0
@@ -332,26 +306,25 @@ Partial Public Class TemplateMassCalc1
         O_sd = 0
         N_sd = 0
         s_sd = 0
-        Se_ave_ele = 0
+        Se_avg_sd = 0
         p_sd = 0
         Se_sd = 0.00000065
         Se_sd_78 = 0.0000001
 
         'lower and upper limits of the atomic mass ranges
         H_min = 1.00784
-        H_avg = 1.00811
+        H_max = 1.00811
         C_min = 12.0096
-        C_avg = 12.0116
+        C_max = 12.0116
         O_min = 15.99903
-        O_avg = 15.99977
+        O_max = 15.99977
         N_min = 14.00643
-        N_avg = 14.00728
+        N_max = 14.00728
         S_min = 32.059
-        S_avg = 32.076
-        S_auto_sd = 0.00364
+        S_max = 32.076
 
-        Semi_totaly = 0
-        Semi_totalY2 = 0
+        CrosslinkNumber = 0
+        PyroNumber = 0
 
         H_pick = 0
         C_pick = 0
@@ -372,9 +345,9 @@ Partial Public Class TemplateMassCalc1
         ' Walks the sequence one character at a time (1-based), uppercased before the formula
         ' lookup.
         For n = 1 To Len(LTrim(SanitizedSeq.txtSStext))
-            tempstring = UCase(Strings.Right(Strings.Left(LTrim(SanitizedSeq.txtSStext), n), 1))
+            strResidue = UCase(Strings.Right(Strings.Left(LTrim(SanitizedSeq.txtSStext), n), 1))
 
-            residueElements = GetFormula(tempstring)
+            residueElements = GetFormula(strResidue)
 
             'summate all individual elements
             elementCount.intCarbon += residueElements.intCarbon
@@ -389,28 +362,28 @@ Partial Public Class TemplateMassCalc1
 
             ' "&" and "^" are counted here to drive the terminal correction below. Their own
             ' formulas are still added above.
-            If tempstring = "&" Then
-                Semi_totaly = Semi_totaly + 1
+            If strResidue = "&" Then
+                CrosslinkNumber = CrosslinkNumber + 1
             End If
-            If tempstring = "^" Then
-                Semi_totalY2 = Semi_totalY2 + 1
+            If strResidue = "^" Then
+                PyroNumber = PyroNumber + 1
             End If
         Next n
 
         ' correct the total formula (i.e. clean up with respect to the N-term, C-term and side chain functional groups)
 
         'normal peptide: N-term is H (one extra hydrogen) C-term is OH (one extra hydrogen, one extra oxygen). Will also be adjusting for extra H in Y2.
-        elementCount.intHydrogen += (Semi_totaly + 1) * 3 - Semi_totalY2 * 1 '3 H extra (for total peptide only) minus extra H in Y2
+        elementCount.intHydrogen += (CrosslinkNumber + 1) * 3 - PyroNumber * 1 '3 H extra (for total peptide only) minus one H for each pyroglutamate
         ' Every "&" adds another 3 H and 1 O on top of the base 3 H and 1 O. For example, one "&"
         ' and no "^" adds 6 H and 2 O, and no "&" with one "^" adds 2 H and 1 O.
-        elementCount.intOxygen += (Semi_totaly + 1) * 1
+        elementCount.intOxygen += (CrosslinkNumber + 1) * 1
 
 
         'Select between average and monoisotopic values
         If RdbAverageMass.Checked Then
             Se_avg = 78.971
             p_avg = 30.973761998
-            Se_ave_ele = 0.004
+            Se_avg_sd = 0.004
             p_sd = 0.0000000025
         End If
 
@@ -436,12 +409,12 @@ Partial Public Class TemplateMassCalc1
         For iterator = 0 To NumberOfMolecules - 1
             'Average Mass Calculation
             If RdbAverageMass.Checked Then
-                C_pick = UniformPick(C_min, C_avg)
-                H_pick = UniformPick(H_min, H_avg)
-                N_pick = UniformPick(N_min, N_avg)
-                O_pick = UniformPick(O_min, O_avg)
-                S_pick = UniformPick(S_min, S_avg)
-                Se_pick = GaussPick(Se_avg, Se_ave_ele)
+                C_pick = UniformPick(C_min, C_max)
+                H_pick = UniformPick(H_min, H_max)
+                N_pick = UniformPick(N_min, N_max)
+                O_pick = UniformPick(O_min, O_max)
+                S_pick = UniformPick(S_min, S_max)
+                Se_pick = GaussPick(Se_avg, Se_avg_sd)
                 P_pick = GaussPick(p_avg, p_sd)
                 Se80_pick = GaussPick(Se_mono, Se_sd)
                 Se78_pick = GaussPick(Se_mono_78, Se_sd_78)
@@ -476,12 +449,10 @@ Partial Public Class TemplateMassCalc1
         Next
 
         Dim sum As Double = 0
-        Dim ammedns As Double = 0
+        Dim MeanMass As Double = 0
         Dim Total_molecule_cnt As Double = 0
         Dim sumOfSquares As Double = 0
         Dim StdDev As Double = 0
-        Dim averagey2 As Double = 0
-        Dim averagey3 As Double = 0
 
         For n = 0 To NumberOfMolecules - 1
             sum += mass_array1(n)
@@ -492,11 +463,11 @@ Partial Public Class TemplateMassCalc1
 
         Next n
         'average mass of molecules
-        ammedns = sum / Total_molecule_cnt
+        MeanMass = sum / Total_molecule_cnt
 
         For n = 0 To NumberOfMolecules - 1
 
-            sumOfSquares += (mass_array1(n) - ammedns) * (mass_array1(n) - ammedns)
+            sumOfSquares += (mass_array1(n) - MeanMass) * (mass_array1(n) - MeanMass)
             BackgroundWorker1.ReportProgress(100)
         Next n
         'standard deviation of the mass
@@ -516,8 +487,8 @@ Partial Public Class TemplateMassCalc1
         elementCount.intSelenium80 = 0
         elementCount.intPhosphorus = 0
 
-        Semi_totaly = 0
-        Semi_totalY2 = 0
+        CrosslinkNumber = 0
+        PyroNumber = 0
 
         ' Puts the bar back to zero before the completion handler writes the final status.
         BackgroundWorker1.ReportProgress(0)
@@ -528,12 +499,8 @@ Partial Public Class TemplateMassCalc1
     ''' * (1.00811 - 1.00784) = 1.007975.
     ''' </summary>
     Private Function UniformPick(ByVal lower_limit As Double, ByRef upper_limit As Double) As Double
-        Dim Mean As Double
-
         Randomize() 'have to have to randomize the seed
-        Mean = (upper_limit - lower_limit) * UniformRandomNumber() + lower_limit
-
-        UniformPick = Mean
+        UniformPick = (upper_limit - lower_limit) * UniformRandomNumber() + lower_limit
 
     End Function
 
@@ -546,9 +513,7 @@ Partial Public Class TemplateMassCalc1
         Dim y As Double
         Dim w As Double
         Dim Result As Double
-        Dim pi As Double
 
-        pi = 4 * Math.Atan(1)
         w = 1
 
         Randomize() 'have to have to randomize the seed
