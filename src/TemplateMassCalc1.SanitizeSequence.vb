@@ -16,17 +16,8 @@ Partial Public Class TemplateMassCalc1
         ' this function strips out blanks, tabs, returns, etc. from the sequence
 
         Dim strSourceString As String = ""
-        Dim strWork As String
-        Dim intLength As Integer
-        Dim strPreviousLetter As String = ""
         Dim strInput As String = ""
-        Dim strOutput As String = ""
-        Dim intCRCount As Integer = 0
         Dim strPrevious As String = ""
-        Dim blnChangeToPyroGlutamate As Boolean = False
-        Dim strOut As String = ""
-        Dim strFirstChar As String = ""
-        Dim strAlkylate As String = ""
         Dim intPyroCounter As Integer = 0
 
         SanitizeSequence.txtSStext = ""
