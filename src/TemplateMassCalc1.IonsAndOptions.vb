@@ -21,7 +21,6 @@ Partial Public Class TemplateMassCalc1
     Private Function GetIons(ByVal txtIonSeq As String) As String
         'This sub routine takes a peptide sequence and returns the corresponding b, c, y and z ions
         '  as a tab delimited table.
-        Const conProtonMass = 1.007276452321 'Kaiser Jul 2005, CODATA (sig fig for 2/3 = 1.007276452321)
         Dim b12 As Double = 0       'CHON monoisotopic b-ion +1 for each runto
         Dim b22 As Double = 0       'CHON monoisotopic b-ion +2 for each runto
         Dim b32 As Double = 0       'CHON monoisotopic b-ion +3 for each runto

@@ -239,6 +239,6 @@ Partial Public Class TemplateMassCalc1
     ''' every m/z by about 0.00055, whatever the charge. A Const with no access modifier is Private,
     ''' so every part of this partial class can see it but nothing outside it can.
     ''' </summary>
-    Const conProtonMass As Double = 1.007276452321
+    Const conProtonMass As Double = 1.007276452321 'Kaiser Jul 2005, CODATA
 
 End Class
