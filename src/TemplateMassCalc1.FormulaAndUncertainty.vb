@@ -3,7 +3,7 @@ Option Explicit On
 Partial Public Class TemplateMassCalc1
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFormula.Click
+    Private Sub btnFormula_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFormula.Click
         Dim ResidueIndex As Integer = 0
         Dim ResidueArray() As String
         Dim SeqArray() As String
@@ -588,7 +588,7 @@ Partial Public Class TemplateMassCalc1
         btnFindMass.Focus()
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chbMoxidized.CheckedChanged
+    Private Sub chbMoxidized_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chbMoxidized.CheckedChanged
 
         ' Both states blank the count and clear the output, so a stale oxidation number never
         ' carries into the next calculation.

@@ -400,12 +400,12 @@ Partial Public Class TemplateMassCalc1
         btnFindMass.Focus()
     End Sub
 
-    Private Sub CheckBox2_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ckbAlkCysteine.CheckedChanged
+    Private Sub ckbAlkCysteine_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ckbAlkCysteine.CheckedChanged
         ClearOutputText()
         btnFindMass.Focus()
     End Sub
 
-    Private Sub CheckBox3_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkPyroGlutamate.CheckedChanged
+    Private Sub chkPyroGlutamate_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkPyroGlutamate.CheckedChanged
         ClearOutputText()
         btnFindMass.Focus()
     End Sub
@@ -414,7 +414,7 @@ Partial Public Class TemplateMassCalc1
     ''' Unchecking clears the added mass and the base residue, so the disabled boxes hold no value.
     ''' Checking clears only the base residue box.
     ''' </summary>
-    Private Sub chbUser_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chbUserDefinedMass.CheckedChanged
+    Private Sub chbUserDefinedMass_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chbUserDefinedMass.CheckedChanged
         If chbUserDefinedMass.Checked = True Then
             lblMass2Add.Enabled = True
             txbAddMass.Enabled = True
@@ -455,18 +455,18 @@ Partial Public Class TemplateMassCalc1
     ''' Any edit to the sequence disables the uncertainty button. This handler never enables it
     ''' again. The status label is stamped with the current time.
     ''' </summary>
-    Private Sub TextBox1_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txbSequence.TextChanged
+    Private Sub txbSequence_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txbSequence.TextChanged
         ClearOutputText()
         ToolStripStatusLabel2.Text = CStr(Now)
         btnStdU.Enabled = False
     End Sub
 
-    Private Sub RadioButton1_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles RdbMonoisotopicMass.CheckedChanged
+    Private Sub RdbMonoisotopicMass_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles RdbMonoisotopicMass.CheckedChanged
         ClearOutputText()
         btnFindMass.Focus()
     End Sub
 
-    Private Sub RadioButton3_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles RdbAverageMass.CheckedChanged
+    Private Sub RdbAverageMass_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles RdbAverageMass.CheckedChanged
         ClearOutputText()
         btnFindMass.Focus()
     End Sub
@@ -524,7 +524,7 @@ Partial Public Class TemplateMassCalc1
     ''' Toggling glycan A enables or disables all of its count boxes and the N/S/T site group
     ''' together, and clears the output either way.
     ''' </summary>
-    Private Sub chkBox_Glycan_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkBox_Glycan_A.CheckedChanged
+    Private Sub chkBox_Glycan_A_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkBox_Glycan_A.CheckedChanged
         If chkBox_Glycan_A.Checked = True Then
             txb_Mannose_A.Enabled = True
             txb_Galactose_A.Enabled = True
@@ -574,7 +574,7 @@ Partial Public Class TemplateMassCalc1
     ''' Same as glycan A for the B set of boxes and its site group. The focus then moves to that
     ''' group.
     ''' </summary>
-    Private Sub chkBox_Glycan_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkBox_Glycan_B.CheckedChanged
+    Private Sub chkBox_Glycan_B_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkBox_Glycan_B.CheckedChanged
         If chkBox_Glycan_B.Checked = True Then
             txb_Mannose_B.Enabled = True
             txb_Galactose_B.Enabled = True

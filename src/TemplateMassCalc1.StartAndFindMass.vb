@@ -65,7 +65,7 @@ Partial Public Class TemplateMassCalc1
 
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnFindMass.Click
+    Private Sub btnFindMass_Click(sender As Object, e As EventArgs) Handles btnFindMass.Click
 
         Dim decimalplace As Integer = 0
         Dim Mass As MassFormula
