@@ -34,8 +34,6 @@ Partial Public Class TemplateMassCalc1
         Dim y32 As Double = 0       'CHON monoisotopic y-ion +3 for each runto
         Dim mfYIon As MassFormula   'CHONS y ion mass formula
         Dim y1ETD As Double = 0     'CHON monoisotopic z+1-ion +1 for runto + H
-        Dim y2ETD As Double = 0     'CHON monoisotopic z+1-ion +2 for runto + H
-        Dim y3ETD As Double = 0     'CHON monoisotopic z+1-ion +3 for runto + H
         Dim yh121 As Double = 0     'CHON monoisotopic y+1-ion for noSH+1H +1
         Dim intCount As Integer     'counter for truncated sequences
         Dim mDiethyl As Double = 0 'N-terminal diethyl mass
